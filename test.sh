@@ -8,7 +8,8 @@ dotnet build Suite.slnx -v q -nologo 2>&1 | grep -E "error|Warn|Build succeeded|
 [ "${PIPESTATUS[0]}" -eq 0 ] || { echo "build failed"; echo "0 passed, 1 failed"; exit 1; }
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 passed=0; failed=0; rc=0
-for dll in bin/*.Tests/*.Tests.dll; do
+for name in $(grep -oE 'tests/[^/"]+\.Tests/' Suite.slnx | cut -d/ -f2); do
+  dll="bin/$name/$name.dll"
   out=$(xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -parallel none -noappdomain 2>&1)
   code=$?
   echo "$out" | grep -vE "^\s*$" | tail -40

@@ -41,6 +41,9 @@ Public Class FRicerca : Inherits System.Windows.Forms.Form
     End Sub
     Public Sub Ricerca()
         Dim A As String = ""
+        ' Runs the dialog's own query again with the labels, alignments and widths it was opened with.
+        Dim fields As String() = XParametri.Split(","c)
+        Me.DBCerca(Me, fields(0), fields(1), fields(2), fields(3), fields(4), fields(5), fields(6), fields(7), fields(8), fields(9), fields(10), fields(11), fields(12), fields(13), Val(fields(14)), Val(fields(15)), Val(fields(16)), Val(fields(17)), Val(fields(18)), Val(fields(19)), Val(fields(20)), XStringaSql)
 
     End Sub
 

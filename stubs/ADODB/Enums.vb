@@ -1,0 +1,18 @@
+' Stand-in for the COM library ADODB (Microsoft ActiveX Data Objects): the enum members the suite passes.
+Namespace ADODB
+    Public Enum CursorTypeEnum
+        adOpenKeyset = 1
+    End Enum
+
+    Public Enum LockTypeEnum
+        adLockOptimistic = 3
+    End Enum
+
+    Public Enum DataTypeEnum
+        adVarChar = 200
+    End Enum
+
+    Public Enum ParameterDirectionEnum
+        adParamInput = 1
+    End Enum
+End Namespace
