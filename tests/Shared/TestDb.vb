@@ -3,7 +3,7 @@
 Imports Microsoft.Data.Sqlite
 
 Public Module TestDb
-    ''' <summary>Makes the file Name in a new temp folder from data/schema.sql (when present) and Sql; returns its path.</summary>
+    ''' <summary>Makes the file Name in a new temp folder from data/schema.sql and Sql; returns its path.</summary>
     Public Function Create(Name As String, ParamArray Sql As String()) As String
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "suite-test-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
@@ -31,14 +31,8 @@ Public Module TestDb
         Return db
     End Function
 
-    ' data/schema.sql, searched upwards from the test assembly's folder (bin/<Name>.Tests/ under the repo root).
+    ' data/schema.sql of the repo whose bin/<Name>.Tests/ holds the test assembly.
     Private Function Schema() As String
-        Dim d = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While d IsNot Nothing
-            Dim f = IO.Path.Combine(d.FullName, "data", "schema.sql")
-            If IO.File.Exists(f) Then Return IO.File.ReadAllText(f)
-            d = d.Parent
-        End While
-        Return ""
+        Return IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(TestDb).Assembly.Location), "..", "..", "data", "schema.sql"))
     End Function
 End Module
