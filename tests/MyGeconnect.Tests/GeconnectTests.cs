@@ -67,7 +67,7 @@ namespace MyGeconnect.Tests
             {
                 db.Open();
                 var cmd = db.CreateCommand();
-                cmd.CommandText = File.ReadAllText(Path.Combine(Path.GetDirectoryName(typeof(GeconnectTests).Assembly.Location), "../../data/schema.sql"));
+                cmd.CommandText = File.ReadAllText(Path.Combine(Path.GetDirectoryName(new Uri(typeof(GeconnectTests).Assembly.CodeBase).LocalPath), "../../data/schema.sql"));
                 cmd.ExecuteNonQuery();
                 cmd.CommandText =
                     "INSERT INTO USERCFG0F (FUTENTE, FSTAMPABOLLE, FSTAMPAPROD, FMYMAIL) VALUES ('ADMIN', 'BOLLE-PRT', 'PROD-PRT', 'mario@ditta.it');" +

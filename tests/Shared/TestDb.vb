@@ -33,6 +33,6 @@ Public Module TestDb
 
     ' data/schema.sql of the repo whose bin/<Name>.Tests/ holds the test assembly.
     Private Function Schema() As String
-        Return IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(TestDb).Assembly.Location), "..", "..", "data", "schema.sql"))
+        Return IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(TestDb).Assembly.CodeBase).LocalPath), "..", "..", "data", "schema.sql"))
     End Function
 End Module

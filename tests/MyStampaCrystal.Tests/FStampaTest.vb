@@ -1,0 +1,183 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports MyStampaCrystal
+Imports MyStampaCrystal.PDFToText
+Imports Xunit
+
+' FStampa as a caller shows it: its properties set, on rows this test writes, with its buttons clicked.
+Public Class FStampaTest
+    Implements IDisposable
+
+    Private ReadOnly Db As ADODB.Connection = TestDb.Connect("Dati.mdb",
+        "CREATE TABLE RIGHEFATTURA (Codice TEXT COLLATE NOCASE, Descrizione TEXT COLLATE NOCASE, Importo DOUBLE)",
+        "INSERT INTO RIGHEFATTURA VALUES ('A1', 'Vite zincata', 12.5), ('B2', 'Dado cieco', 3)",
+        "INSERT INTO ARCDOCTIPDOC0F VALUES ('DOCUMENTI DI VENDITA', 'VENDITE', 2)",
+        "INSERT INTO ARCDOC1F (FTIPODOC, FCODICE, FDOCUMENTO, FDESCRIZIONE, idRecord) VALUES ('DOCUMENTI DI VENDITA', 'FT6', 'FT6.PDF', 'x', 41)")
+    Private ReadOnly Dir As String = Path.GetDirectoryName(Db.ConnectionString.Split(";"c)(1).Replace("Data Source=", "")) & "/"
+    Private ReadOnly F As New FStampa
+
+    Public Sub New()
+        File.WriteAllLines(Dir & "Fattura.rpt", {"@Titolo=""""", "@Note="""""})
+        F.VDBcrx = Db
+        F.VdirStampe = Dir
+        F.VNomeReport = "Fattura.rpt"
+        F.VstringaSql = "SELECT Codice, Descrizione, Importo FROM RIGHEFATTURA ORDER BY Codice"
+        F.VNumFormula = 1
+        F.VNformulas(1) = "Titolo"
+        F(1) = """FATTURA 7"""
+        F.VdirArchiviati = Dir
+        F.VCodiceDocumento = "FT7"
+        F.VCampo1 = "ROSSI" : F.VCampo2 = "2024" : F.VCampo3 = "MILANO"
+        F.VSMTP = "127.0.0.1"
+        F.VMyEmail = "ufficio@esempio.it" : F.VaEmail = "cliente@esempio.it"
+        F.VOggetto = "Fattura 7" : F.VTesto = "In allegato la fattura."
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        F.Dispose()
+        Db.Close()
+    End Sub
+
+    ' Shows F modally and runs Azione on it; a timer hands every open form to Risposta meanwhile,
+    ' so the dialogs the code opens (preview, mail form, message boxes) are answered. Those dialogs
+    ' are disposed at the end: Mono's finalizer of an undisposed owned form fails once F is gone.
+    Private Sub Esegui(Azione As Action, Risposta As Action(Of Form))
+        Dim Errore As Exception = Nothing
+        Dim Dialoghi As New HashSet(Of Form)
+        Using Orologio As New Timer With {.Interval = 200}
+            AddHandler Orologio.Tick, Sub()
+                                          For Each Dialogo In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot F).ToList()
+                                              Dialoghi.Add(Dialogo)
+                                              Risposta(Dialogo)
+                                          Next
+                                      End Sub
+            AddHandler F.Shown, Sub()
+                                    Orologio.Start()
+                                    Try
+                                        Azione()
+                                    Catch ex As Exception
+                                        Errore = ex
+                                    End Try
+                                    F.Close()
+                                End Sub
+            F.ShowDialog()
+        End Using
+        For Each Dialogo In Dialoghi
+            Dialogo.Dispose()
+        Next
+        If Errore IsNot Nothing Then Throw New Exception("Azione", Errore)
+    End Sub
+
+    Private Shared Sub ChiudiAnteprima(Form As Form)
+        If TypeOf Form Is Fanteprima Then Form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnteprimaShowsTheRowsAndTheFormula()
+        Dim Testo As String = Nothing
+        Esegui(Sub() F.Banteprima.PerformClick(),
+               Sub(Form)
+                   If TypeOf Form Is Fanteprima Then Testo = CType(Form, Fanteprima).CrystalReportViewer1.Text : Form.Close()
+               End Sub)
+        Assert.Contains("Titolo: ""FATTURA 7""", Testo)
+        Assert.Contains("A1" & vbTab & "Vite zincata" & vbTab & "12,5", Testo)
+        Assert.Contains("B2" & vbTab & "Dado cieco" & vbTab & "3", Testo)
+        Assert.False(File.Exists(Dir & "VENDITE\ROSSI\FT7.PDF"))
+    End Sub
+
+    <Fact>
+    Public Sub EsportaWritesAPdfWhoseTextHoldsTheRows()
+        Esegui(Sub()
+                   F.Destinazione.Text = Dir & "Fattura.PDF"
+                   F.Besporta.PerformClick()
+               End Sub, AddressOf ChiudiAnteprima)
+        Dim Testo = New ExtractPDF().ConvertToText(Dir & "Fattura.PDF", Nothing)
+        Assert.Contains("FATTURA 7", Testo)
+        Assert.Contains("Vite zincata", Testo)
+        Assert.Contains("Dado cieco", Testo)
+    End Sub
+
+    <Fact>
+    Public Sub AnteprimaWithArchiviaFilesTheDocumentAndItsRows()
+        Esegui(Sub()
+                   F.ChSIARCHIVIA.Checked = True
+                   F.Banteprima.PerformClick()
+               End Sub, AddressOf ChiudiAnteprima)
+        ' ARCDOCTIPDOC0F: folder VENDITE, FFASCICOLO 2 = a subfolder named after FCAMPO1.
+        Assert.Contains("Vite zincata", New ExtractPDF().ConvertToText(Dir & "VENDITE\ROSSI\FT7.PDF", Nothing))
+        Assert.Contains("Dado cieco", VDESCRFULLTEXT)
+        Dim R As New ADODB.Recordset
+        R.Open("SELECT FCODICE, FCAMPO1, FCAMPO2, FCAMPO3, FCAMPO4 FROM ARCDOC0F WHERE FTIPODOC = 'DOCUMENTI DI VENDITA'", Db, 1, 3)
+        Assert.Equal({"FT7", "ROSSI", "2024", "MILANO", " "}, Enumerable.Range(0, 5).Select(Function(i) R.Fields(i).Value))
+        R.Close()
+        R.Open("SELECT FDOCUMENTO, FDESCRIZIONE, idRecord FROM ARCDOC1F WHERE FCODICE = 'FT7'", Db, 1, 3)
+        Assert.Equal({"FT7.PDF", "ROSSI MILANO 2024", 42}, Enumerable.Range(0, 3).Select(Function(i) R.Fields(i).Value))
+        R.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InviaMailSendsTheExportedDocumentToTheSmtpServer()
+        Dim Server As New TcpListener(IPAddress.Loopback, 25)
+        Server.Start()
+        Dim Ricevuto = Threading.Tasks.Task.Run(Function() Smtp(Server))
+        Dim Allegato As String = Nothing
+        Try
+            Esegui(Sub() F.Bmail.PerformClick(),
+                   Sub(Form)
+                       If TypeOf Form Is FormMail AndAlso Allegato Is Nothing Then
+                           Allegato = CType(Form, FormMail).txtAllegato.Text
+                           Form.BeginInvoke(New MethodInvoker(AddressOf CType(Form, FormMail).BINVIA.PerformClick))
+                       ElseIf TypeOf Form IsNot FormMail Then
+                           Form.Close()   ' the message boxes that report the sending
+                       End If
+                   End Sub)
+            Assert.True(Ricevuto.Wait(10000))
+        Finally
+            Server.Stop()
+        End Try
+        Assert.Equal(Dir & "Temp\FT7.PDF", Allegato)
+        Dim Mail = Ricevuto.Result
+        Assert.Contains("RCPT TO:<cliente@esempio.it>", Mail)
+        Assert.Contains("Subject: Fattura 7", Mail)
+        Assert.Matches("(?i)content-disposition: attachment; filename=""[^""]*FT7\.PDF""\s+JVBERi0", Mail)  ' a PDF file
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyRecipientFailsBeforeSending()
+        Using Mail As New FormMail
+            Mail.txtFromEmail.Text = "ufficio@esempio.it"
+            Mail.txtToEmail.Text = ""
+            Assert.Throws(Of ArgumentException)(Sub() Mail.InvioEMail())
+        End Using
+    End Sub
+
+    ' A minimal SMTP server for one client: answers every command and returns what it received.
+    Private Shared Function Smtp(Server As TcpListener) As String
+        Dim Dati As New Text.StringBuilder
+        Using Client = Server.AcceptTcpClient(), Flusso = Client.GetStream(), R As New StreamReader(Flusso), W As New StreamWriter(Flusso)
+            W.NewLine = vbCrLf : W.AutoFlush = True
+            W.WriteLine("220 localhost")
+            Dim Linea = R.ReadLine()
+            Do Until Linea Is Nothing
+                Dati.AppendLine(Linea)
+                If Linea.ToUpper = "DATA" Then
+                    W.WriteLine("354 avanti")
+                    Do Until Linea = "."
+                        Linea = R.ReadLine()
+                        Dati.AppendLine(Linea)
+                    Loop
+                    W.WriteLine("250 ok")
+                ElseIf Linea.ToUpper = "QUIT" Then
+                    W.WriteLine("221 ciao")
+                    Exit Do
+                Else
+                    W.WriteLine("250 ok")
+                End If
+                Linea = R.ReadLine()
+            Loop
+        End Using
+        Return Dati.ToString
+    End Function
+
+End Class
