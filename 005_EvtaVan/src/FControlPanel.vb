@@ -38,7 +38,7 @@ Public Class FControlPanel
 
         Opacity = 0.9
 
-        LETTO = Command()
+        LETTO = Interaction.Command()
         parametri = LETTO.Split("$")
 
         If parametri(0).Trim = "" Then
@@ -765,7 +765,7 @@ Public Class FControlPanel
             Case "FormSCADENZE"
 
                 Dim nuovaform15 As New FormSCADENZE
-                nuovaform15.VConnection = DB2
+                nuovaform15.VConnection = DB1
                 nuovaform15.VConnection2 = DB2
                 nuovaform15.VTipoConnessione = TipoConnessione
                 nuovaform15.Show()
@@ -805,6 +805,7 @@ Public Class FControlPanel
         ApriDOCUMENTI("", "FormVendutoDaIncassare")
         ApriDOCUMENTI("", "FormAcquistatoDaPagare")
         ApriDOCUMENTI("", "FormChartOrdini")
+        ApriDOCUMENTI("", "FormVenditeDeposito")
     End Sub
 
     Private Sub BFINE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -919,6 +920,11 @@ Public Class FControlPanel
         SQLScrivi("CFGPANEL0F", Wfld, WVALORI, 2, User, "MAIN", _
                   Me.Location.X, Me.Location.Y, Me.Size.Width, Me.Size.Height, Nothing, "1")
 
+    End Sub
+
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Me.myFormDragging = True
+        Me.myPointClicked = New Point(e.X, e.Y)
     End Sub
 
     Private Sub frmMain_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp

@@ -267,11 +267,11 @@ Public Class FormORDINIF
             VDataPrevistaConsegna2.Text = VDataPrevistaConsegna1.Text
         End If
 
-        If Trim(VDataPrevistaConsegna1.Text) <> "" Then
+        If Trim(VDataPrevistaConsegna1.Text) <> "" And VDataPrevistaConsegna1.Text <> "00.00.00" Then
             XConsegnaDa = VDataPrevistaConsegna1.Text
         End If
 
-        If Trim(VDataPrevistaConsegna2.Text) <> "" Then
+        If Trim(VDataPrevistaConsegna2.Text) <> "" And VDataPrevistaConsegna2.Text <> "00.00.00" Then
             XConsegnaA = VDataPrevistaConsegna2.Text
         End If
 
@@ -354,7 +354,7 @@ Public Class FormORDINIF
         MyRicerca.VstringaSql = stringa
         MyRicerca.VnomeCampo = VTipDoc1
         MyRicerca.VConnection = DBR
-        MyRicerca.Vparametri = "Tipo Documento,S,Descrizione,S, ,S, ,S, ,S, ,S, ,S, ,S,150,300,0,0,0,0,0"
+        MyRicerca.Vparametri = "Tipo Documento,S,Descrizione,S, ,S, ,S, ,S, ,S, ,S,150,300,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
@@ -367,7 +367,7 @@ Public Class FormORDINIF
         MyRicerca.VstringaSql = stringa
         MyRicerca.VnomeCampo = VTipDoc2
         MyRicerca.VConnection = DBR
-        MyRicerca.Vparametri = "Tipo Documento,S,Descrizione,S, ,S, ,S, ,S, ,S, ,S, ,S,150,300,0,0,0,0,0"
+        MyRicerca.Vparametri = "Tipo Documento,S,Descrizione,S, ,S, ,S, ,S, ,S, ,S,150,300,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 

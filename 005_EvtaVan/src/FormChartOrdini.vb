@@ -1,6 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports ADODB
+Imports Super2d3dGraphLibrary
 ''' <summary>
 ''' Chart of monthly customer order values for one year. Its layout is saved in CFGPANEL0F under
 ''' user, application and Progressivo.
@@ -199,8 +200,8 @@ Public Sub CompilaSQL()
     VDataPrevistaConsegna1.Text = FormData(VDataPrevistaConsegna1.Text)
     VDataPrevistaConsegna2.Text = FormData(VDataPrevistaConsegna2.Text)
     If Trim(VDataPrevistaConsegna1.Text) <> "" And Trim(VDataPrevistaConsegna2.Text) = "" Then VDataPrevistaConsegna2.Text = VDataPrevistaConsegna1.Text
-    If Trim(VDataPrevistaConsegna1.Text) <> "" Then DataIniziale = VDataPrevistaConsegna1.Text
-    If Trim(VDataPrevistaConsegna2.Text) <> "" Then DataFinale = VDataPrevistaConsegna2.Text
+    If Trim(VDataPrevistaConsegna1.Text) <> "" And VDataPrevistaConsegna1.Text <> "00.00.00" Then DataIniziale = VDataPrevistaConsegna1.Text
+    If Trim(VDataPrevistaConsegna2.Text) <> "" And VDataPrevistaConsegna2.Text <> "00.00.00" Then DataFinale = VDataPrevistaConsegna2.Text
 
     ' Clears last search's monthly totals, so months with no rows chart as 0.
     Array.Clear(ArrMesiT2, 0, ArrMesiD.Length)
@@ -238,7 +239,7 @@ Public Sub CompilaSQL()
         While Not RsTemp.EOF
             Conta = Conta + 1
             ValoreMese = ValoreMese + RsTemp.Fields("Qta1").Value
-            ArrMesiT2(XnumMese - 1) = RsTemp.Fields("Qta1").Value
+            ArrMesiT2(XnumMese) = RsTemp.Fields("Qta1").Value
             RsTemp.MoveNext()
         End While
         RsTemp.Close()

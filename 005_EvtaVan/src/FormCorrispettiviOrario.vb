@@ -908,6 +908,12 @@ Public Class FormCorrispettiviOrario
 
     End Sub
 
+    Private Sub Chart1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouseDownPoint = New Point(e.X, e.Y)
+        origRotation = Chart1.ChartAreas(0).Area3DStyle.Rotation
+        origInclination = Chart1.ChartAreas(0).Area3DStyle.Inclination
+    End Sub
+
     Private Sub Chart1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart1.MouseUp
         Chart1.Cursor = Cursors.Hand
         ' Resetting to Empty ends the drag, so later moves leave the angles alone.
@@ -940,14 +946,14 @@ Public Class FormCorrispettiviOrario
     End Sub
 
     ''' <summary>
-    ''' This article lookup uses DB1, while the other lookups use DBR. It fills only the start
-    ''' article box.
+    ''' This article lookup uses DB1, while the other lookups use DBR. It fills the start article
+    ''' box, or the end one when started from Button3.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, Button3.Click
 
         MyRicercaArticoli = New FricercaArticoli
         MyRicercaArticoli.VstringaSql = " "
-        MyRicercaArticoli.VnomeCampo = CodParte1
+        MyRicercaArticoli.VnomeCampo = If(sender Is Button3, Codparte2, CodParte1)
         MyRicercaArticoli.VConnection = Module1.DB1
         MyRicercaArticoli.ShowDialog()
         MyRicercaArticoli.ListView1.Focus()
@@ -1126,7 +1132,7 @@ Public Class FormCorrispettiviOrario
         End If
     End Sub
 
-    Private Sub VdesDeposito_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VdesDeposito.Leave
+    Private Sub Vdeposito_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vdeposito.Leave
         If Me.Vdeposito.Text.Trim = "" Then
             Me.VdesDeposito.Text = ""
         End If

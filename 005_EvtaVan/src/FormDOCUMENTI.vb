@@ -320,10 +320,10 @@ NoDati:
         If Trim(VDataFattura1.Text) <> "" And Trim(VDataFattura2.Text) = "" Then
             VDataFattura2.Text = VDataFattura1.Text
         End If
-        If Trim(VDataFattura1.Text) <> "" Then
+        If Trim(VDataFattura1.Text) <> "" And VDataFattura1.Text <> "00.00.00" Then
             Data1 = VDataFattura1.Text
         End If
-        If Trim(VDataFattura2.Text) <> "" Then
+        If Trim(VDataFattura2.Text) <> "" And VDataFattura2.Text <> "00.00.00" Then
             Data2 = VDataFattura2.Text
         End If
         Stringasql = "SELECT [Tabella Bolle].* "

@@ -140,12 +140,12 @@ Partial Public Class FormFatturatoMensile
                 GG0 = "01"
             End If
 
-            ' Only the last month ends on the day typed in Vdata2; earlier months end on the day
-            ' GGMESE gives for that month.
+            ' Only the last month ends on the day typed in Vdata2; earlier months end on the last
+            ' day of that month in Anno (29 February in a leap year).
             If mese = mese1 AndAlso Vdata2.Text <> "__/__" AndAlso Vdata2.Text <> "" AndAlso Vdata2.Text.Trim <> "/" Then
                 GGMESE1 = Mid(Vdata2.Text, 1, 2).ToString.PadLeft(2, "0")
             Else
-                GGMESE1 = GGMESE(MESE0)
+                GGMESE1 = Date.DaysInMonth(Anno, mese)
             End If
 
             ' Built as dd/mm/yyyy, so GG0 "05" and MESE0 "03" give "05/03/" followed by Anno.

@@ -476,6 +476,12 @@ Partial Public Class FormFatturatoMensile
         End If
     End Sub
 
+    Private Sub Chart1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart1.MouseDown
+        mouseDownPoint = New Point(e.X, e.Y)
+        origRotation = Chart1.ChartAreas(0).Area3DStyle.Rotation
+        origInclination = Chart1.ChartAreas(0).Area3DStyle.Inclination
+    End Sub
+
     Private Sub Chart1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart1.MouseUp
         Chart1.Cursor = Cursors.Hand
         ' Ends the drag; later moves leave the angles as they are.

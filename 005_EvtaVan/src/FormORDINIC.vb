@@ -109,7 +109,7 @@ Public Class FormORDINIC
     Public Sub ApriSelezioneDocumenti()
 
         If BoXRicerca.Visible = True Then
-            Dim a = New System.Drawing.Size(SalvaWidth, SalvaHeight)
+            Me.Size = New System.Drawing.Size(SalvaWidth, SalvaHeight)
             BoXRicerca.Visible = False
         Else
             ' The current size is kept so that CompilaSQL can put the form back after a search.
@@ -288,8 +288,8 @@ Public Class FormORDINIC
             VDataPrevistaConsegna2.Text = VDataPrevistaConsegna1.Text
         End If
 
-        If Trim(VDataPrevistaConsegna1.Text) <> "" Then xDp1 = CDate(VDataPrevistaConsegna1.Text)
-        If Trim(VDataPrevistaConsegna2.Text) <> "" Then xDp2 = CDate(VDataPrevistaConsegna2.Text)
+        If Trim(VDataPrevistaConsegna1.Text) <> "" And VDataPrevistaConsegna1.Text <> "00.00.00" Then xDp1 = CDate(VDataPrevistaConsegna1.Text)
+        If Trim(VDataPrevistaConsegna2.Text) <> "" And VDataPrevistaConsegna2.Text <> "00.00.00" Then xDp2 = CDate(VDataPrevistaConsegna2.Text)
 
         Dim StringaSql As String
         Dim nomecampo(), ValoriRicerca(), Valore() As String

@@ -196,11 +196,11 @@ Public Class FormOrdinatoFornMensile
                     XIAS = (DateAndTime.Day(Vdata2.Text))
                     GIORNO2 = XIAS.ToString.PadLeft(2, "0")
                 Else
-                    GIORNO2 = GGMESE(CInt(mese))
+                    GIORNO2 = Date.DaysInMonth(Anno, CInt(mese))
                 End If
 
             Else
-                GIORNO2 = GGMESE(CInt(mese))
+                GIORNO2 = Date.DaysInMonth(Anno, CInt(mese))
             End If
 
             XGiorno1 = GIORNO1 & "/" & mese & "/" & Anno
@@ -455,6 +455,8 @@ Public Class FormOrdinatoFornMensile
         Select Case TipoGrafico
             Case "BAR3D"
                 Chart1.Legends.Add(legend)
+            Case "LINE"
+                Chart2.Legends.Add(legend)
             Case "3DSPINE"
                 Chart1.Legends.Add(legend)
             Case "PIE"
@@ -578,7 +580,7 @@ Public Class FormOrdinatoFornMensile
 
         MySql = "SELECT FORNITORI.[cod fornitore], FORNITORI.[rag sociale fornitore], FORNITORI.[indirizzo fornitore], FORNITORI.cap, FORNITORI.città "
         MySql = MySql & " From FORNITORI "
-        If Trim(VCodCli1.Text.Trim) = "" Then
+        If Trim(VCodCli1.Text.Trim) <> "" Then
             MySql = MySql & " Where (FORNITORI.[rag sociale fornitore] Like '" & Trim(VCodCli1.Text) & "%' ) "
         End If
         MySql = MySql & " Order by FORNITORI.[rag sociale fornitore]"
@@ -599,8 +601,8 @@ Public Class FormOrdinatoFornMensile
 
         MySql = "SELECT FORNITORI.[cod fornitore], FORNITORI.[rag sociale fornitore], FORNITORI.[indirizzo fornitore], FORNITORI.cap, FORNITORI.città "
         MySql = MySql & " From FORNITORI "
-        If Trim(VCodCli1.Text.Trim) = "" Then
-            MySql = MySql & " Where (FORNITORI.[rag sociale fornitore] Like '" & Trim(VCodCli1.Text) & "%' ) "
+        If Trim(VCodCli2.Text.Trim) <> "" Then
+            MySql = MySql & " Where (FORNITORI.[rag sociale fornitore] Like '" & Trim(VCodCli2.Text) & "%' ) "
         End If
         MySql = MySql & " Order by FORNITORI.[rag sociale fornitore]"
 
@@ -781,6 +783,12 @@ Public Class FormOrdinatoFornMensile
         Chart1.ChartAreas(0).Area3DStyle.Inclination = inclination
         Chart1.Invalidate()
         Chart1.Update()
+    End Sub
+
+    Private Sub Chart1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouseDownPoint = New Point(e.X, e.Y)
+        origRotation = Chart1.ChartAreas(0).Area3DStyle.Rotation
+        origInclination = Chart1.ChartAreas(0).Area3DStyle.Inclination
     End Sub
 
     Private Sub Chart1_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Chart1.MouseUp

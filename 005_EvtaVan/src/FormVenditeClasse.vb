@@ -360,16 +360,16 @@ Public Class FormVenditeClasse
         SQLAggiornaStringasql("CFGPANEL0F", nomecampo, Valorecampo, 2, filtro, User, VTIPOAPPLICAZIONE.Text, Progressivo)
     End Sub
     ''' <summary>
-    ''' Copies elements 1..NumeroElementi of the source arrays into arrays sized NumeroElementi + 1,
-    ''' then binds labels as X and values as Y.
+    ''' Copies elements 1..NumeroElementi of the source arrays into 0-based arrays, one point per
+    ''' element, then binds labels as X and values as Y.
     ''' </summary>
     Sub CaricaChartNET(Legend() As String, valori() As Double, Serie As String, NumeroElementi As Integer)
         Dim Indice As Integer
-        Dim xValori(NumeroElementi) As Double
-        Dim xLegend(NumeroElementi) As String
+        Dim xValori(NumeroElementi - 1) As Double
+        Dim xLegend(NumeroElementi - 1) As String
         For Indice = 1 To NumeroElementi
-            xValori(Indice) = valori(Indice)
-            xLegend(Indice) = Legend(Indice)
+            xValori(Indice - 1) = valori(Indice)
+            xLegend(Indice - 1) = Legend(Indice)
         Next Indice
         Chart1.Series(Serie).Points.DataBindXY(xLegend, xValori)
     End Sub
@@ -513,7 +513,7 @@ Public Class FormVenditeClasse
     End Sub
     Private Sub FormOrdiniVendite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim indice As Integer
-        For indice = Year(Today) - 3 To 2020
+        For indice = Year(Today) - 3 To Math.Max(2020, Year(Today))
             VANNO.Items.Add(indice)
             VANNO2.Items.Add(indice)
             VANNO3.Items.Add(indice)
@@ -931,6 +931,12 @@ Public Class FormVenditeClasse
             Chart1.Invalidate()
             Chart1.Update()
         End If
+    End Sub
+
+    Private Sub Chart1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouseDownPoint = New Point(e.X, e.Y)
+        origRotation = Chart1.ChartAreas(0).Area3DStyle.Rotation
+        origInclination = Chart1.ChartAreas(0).Area3DStyle.Inclination
     End Sub
 
     Private Sub Chart1_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Chart1.MouseUp

@@ -137,13 +137,13 @@ Partial Public Class FormVenditeDeposito
                 xlabel1 = "01"
             End If
 
-            ' Only the last month ends on the day typed in Vdata2. Every other month ends on the
-            ' day GGMESE returns for it. For example, 15/03 to 10/05 queries 15/03 to
-            ' GGMESE("03")/03, then 01/04 to GGMESE("04")/04, then 01/05 to 10/05, all in VANNO.
+            ' Only the last month ends on the day typed in Vdata2. Every other month ends on its
+            ' last day in VANNO. For example, 15/03 to 10/05 queries 15/03 to 31/03, then 01/04 to
+            ' 30/04, then 01/05 to 10/05, all in VANNO.
             If m = mese2 AndAlso Vdata2.Text <> "__/__" AndAlso Vdata2.Text <> "" AndAlso Vdata2.Text.Trim <> "/" Then
                 xlabel2 = (Mid(Vdata2.Text, 1, 2)).ToString.PadLeft(2, "0"c)
             Else
-                xlabel2 = GGMESE(Mera)
+                xlabel2 = Date.DaysInMonth(VANNO.Text, m)
             End If
 
             WDATA1 = xlabel1 + "/" + Mera + "/" + VANNO.Text

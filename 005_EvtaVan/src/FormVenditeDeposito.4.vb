@@ -118,6 +118,7 @@ Partial Public Class FormVenditeDeposito
     Public Sub ApriSelezioneDocumenti()
         If BoxRicerca.Visible = True Then
             Dim S As New Size(SalvaWidth, SalvaHeight)
+            Me.Size = S
             BoxRicerca.Visible = False
             BnuovaRicerca.Visible = False
         Else
@@ -144,7 +145,7 @@ Partial Public Class FormVenditeDeposito
 
     Private Sub FormOrdiniVendite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        For Kann As Integer = Year(Today) - 3 To 2020
+        For Kann As Integer = Year(Today) - 3 To Math.Max(2020, Year(Today))
             VANNO.Items.Add(Kann)
         Next
 
@@ -477,6 +478,12 @@ Partial Public Class FormVenditeDeposito
 
     End Sub
 
+    Private Sub Chart1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart1.MouseDown
+        mouseDownPoint = New Point(e.X, e.Y)
+        origRotation = Chart1.ChartAreas(0).Area3DStyle.Rotation
+        origInclination = Chart1.ChartAreas(0).Area3DStyle.Inclination
+    End Sub
+
     Private Sub Chart1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart1.MouseUp
         Chart1.Cursor = Cursors.Hand
         mouseDownPoint = Point.Empty
@@ -659,7 +666,7 @@ Partial Public Class FormVenditeDeposito
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         Dim VstringaSql As String = "SELECT TAbellaDepositi.IdDep, TAbellaDepositi.Deposito "
         VstringaSql = VstringaSql & " FROM TAbellaDepositi "
-        If Trim(VdesStagione.Text.Trim) <> "" Then
+        If Trim(Vdeposito1.Text.Trim) <> "" Then
             VstringaSql = VstringaSql & " WHERE ((TAbellaDepositi.Deposito) Like '" & Replace(Vdeposito1.Text, "'", "''") & "%') "
         End If
         VstringaSql = VstringaSql & " Order by Deposito"
@@ -682,7 +689,7 @@ Partial Public Class FormVenditeDeposito
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Dim VstringaSql As String = "SELECT TAbellaDepositi.IdDep, TAbellaDepositi.Deposito "
         VstringaSql = VstringaSql & " FROM TAbellaDepositi "
-        If Trim(VdesStagione.Text.Trim) <> "" Then
+        If Trim(Vdeposito2.Text.Trim) <> "" Then
             VstringaSql = VstringaSql & " WHERE ((TAbellaDepositi.Deposito) Like '" & Replace(Vdeposito2.Text, "'", "''") & "%') "
         End If
         VstringaSql = VstringaSql & " Order by Deposito"
@@ -704,7 +711,7 @@ Partial Public Class FormVenditeDeposito
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         Dim VstringaSql As String = "SELECT TAbellaDepositi.IdDep, TAbellaDepositi.Deposito "
         VstringaSql = VstringaSql & " FROM TAbellaDepositi "
-        If Trim(VdesStagione.Text.Trim) <> "" Then
+        If Trim(Vdeposito3.Text.Trim) <> "" Then
             VstringaSql = VstringaSql & " WHERE ((TAbellaDepositi.Deposito) Like '" & Replace(Vdeposito3.Text, "'", "''") & "%') "
         End If
         VstringaSql = VstringaSql & " Order by Deposito"

@@ -1,4 +1,4 @@
-Partial Class FormVendutoOrdinato
+Partial Class FormVenditeSettimana
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer

@@ -3,7 +3,7 @@ Imports System
 Imports System.Drawing
 Imports System.Windows.Forms.DataVisualization.Charting
 
-Partial Public Class FormVendutoOrdinato
+Partial Public Class FormVenditeSettimana
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
@@ -238,10 +238,10 @@ Partial Public Class FormVendutoOrdinato
         Totale = 0
         Aggreg = "Analisi Venduto per Settimana "
 
-        If VANNO.Text.Trim = "" And Vdata1.Text = "__/__/____" Then Exit Sub
+        If VANNO.Text.Trim = "" And (Vdata1.Text = "__/__/____" Or Vdata1.Text = "00.00.00") Then Exit Sub
         If Vdata1.Text <> "__/__/____" And Vdata1.Text <> "00.00.00" Then
-            x = DateAndTime.Month(CType(Vdata1.Text, Date))
-            Y = DateAndTime.Month(CType(Vdata2.Text, Date))
+            x = DatePart(DateInterval.WeekOfYear, CType(Vdata1.Text, Date), FirstDayOfWeek.Monday)
+            Y = DatePart(DateInterval.WeekOfYear, CType(Vdata2.Text, Date), FirstDayOfWeek.Monday)
             VANNO.Text = DateAndTime.Year(CType(Vdata1.Text, Date))
         Else
             x = 1
@@ -294,6 +294,7 @@ Partial Public Class FormVendutoOrdinato
             ' The range runs from Da to seven days later, and both ends are included by the >= and
             ' <= below.
             a = DateAndTime.DateAdd(DateInterval.Day, 7, Da)
+            Vetto = 0
 
 
             ' ESEGUI IL CONTEGGIO SUL FATTURATO,PRIMA NETTO
@@ -323,20 +324,21 @@ Partial Public Class FormVendutoOrdinato
             Do While RsQuery.EOF = False
                 Vetto = RsQuery.Fields("Qta1").Value
                 Totale = Totale + RsQuery.Fields("Qta1").Value
+                ContaRecord = ContaRecord + 1
 
                 RsQuery.MoveNext()
 
                 Application.DoEvents()
             Loop
             RsQuery.Close()
-            ' Only LINE and 3DSPINE get a point for each week, added in week order.
+            ' Each week gets one point, added in week order: LINE on Chart2, the others on Chart1.
             Select Case TipoGrafico
                 Case "LINE"
 
                     Chart2.Series("Series1").Points.AddY(Vetto)
 
 
-                Case "3DSPINE"
+                Case "3DSPINE", "BAR3D"
 
 
                     Chart1.Series("Series1").Points.AddY(Vetto)
@@ -444,6 +446,7 @@ Partial Public Class FormVendutoOrdinato
     Public Sub SalvaStato()
         ' SE CERCA DI MEMORIZZARE UNA RICERCA ALLORA INSERISCILA NEL DATABASE
         Dim ArrayCampi(10) As String, ArrayValori(10) As String, S As String
+        If Progressivo = 0 Then Exit Sub
         ' "T" when Trasparente is set, otherwise "V".
         If Trasparente Then S = "T"
         If Trasparente = False Then S = "V"

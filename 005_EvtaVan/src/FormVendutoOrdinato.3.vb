@@ -16,7 +16,7 @@ Imports System.Windows.Forms.DataVisualization
 Imports System.Windows.Forms.DataVisualization.Charting
 
 
-Partial Public Class FormVendutoOrdinato
+Partial Public Class FormVenditeSettimana
     Inherits System.Windows.Forms.Form
 
     Public Sub Compilasql(ByVal TipoGrafico As String)
@@ -29,7 +29,7 @@ Partial Public Class FormVendutoOrdinato
         Me.Size = Size1
 
         BoxRicerca.Visible = False
-        CaricaIstogramma(TipoGrafico)
+        CaricaIstogrammaSettimana(TipoGrafico)
         SplitContainer1.SplitterDistance = 160
     End Sub
     Public Sub ApriSelezioneDocumenti()
@@ -186,6 +186,14 @@ Partial Public Class FormVendutoOrdinato
             DBR = value
         End Set
     End Property
+    Public Property VConnection2() As Connection
+        Get
+            Return DBR2
+        End Get
+        Set(ByVal value As Connection)
+            DBR2 = value
+        End Set
+    End Property
     Public Property VstringaSql() As String
         Get
             Return Me.XStringaSql
@@ -280,6 +288,12 @@ Partial Public Class FormVendutoOrdinato
             Chart1.Invalidate()
             Chart1.Update()
         End If
+    End Sub
+
+    Private Sub Chart1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart1.MouseDown
+        mouseDownPoint = New Point(e.X, e.Y)
+        origRotation = Chart1.ChartAreas(0).Area3DStyle.Rotation
+        origInclination = Chart1.ChartAreas(0).Area3DStyle.Inclination
     End Sub
 
     Private Sub Chart1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart1.MouseUp

@@ -1,4 +1,4 @@
-Partial Class FormVendutoOrdinato
+Partial Class FormVenditeSettimana
     Inherits System.Windows.Forms.Form
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -27,7 +27,7 @@ Partial Class FormVendutoOrdinato
         DataPoint3 = New System.Windows.Forms.DataVisualization.Charting.DataPoint(3.0R, 70.0R)
         DataPoint4 = New System.Windows.Forms.DataVisualization.Charting.DataPoint(4.0R, 85.0R)
         Dim Title1 As System.Windows.Forms.DataVisualization.Charting.Title = New System.Windows.Forms.DataVisualization.Charting.Title()
-        resources = New System.ComponentModel.ComponentResourceManager(GetType(FormVendutoOrdinato))
+        resources = New System.ComponentModel.ComponentResourceManager(GetType(FormVenditeSettimana))
         Me.ToolStripContainer1 = New System.Windows.Forms.ToolStripContainer()
         Me.StatusStrip2 = New System.Windows.Forms.StatusStrip()
         Me.BoxRicerca = New System.Windows.Forms.GroupBox()

@@ -4,13 +4,17 @@ Imports Super2d3dGraphLibrary.Super2d3dGraph
 Imports Super2d3dGraphLibrary.SuperText
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Public Class FormVendutoOrdinato
+Partial Public Class FormVenditeSettimana
     Inherits System.Windows.Forms.Form
 
     'Richiesto da Progettazione Windows Form
     Private components As System.ComponentModel.IContainer
 
     Public XStringaSql As String
+    ''' <summary>
+    ''' Filters FControlPanel restores into every sales panel; this weekly panel has no boxes for them.
+    ''' </summary>
+    Friend VANNO2, VANNO3, Vclasse1, Vclasse2, Vclasse3, Vmarca, Vstagione As New TextBox
 
     ''' <summary>
     ''' The explicit False and 0 initializers here and below match the Visual Basic defaults for

@@ -448,7 +448,7 @@ L0:
             Next k
         End If
 
-        Xrs.Open(SQLChain, DBR2, 1, 3)
+        Xrs.Open(SQLChain, DB2, 1, 3)
         If Not Xrs.EOF = True Or Not Xrs.BOF = True Then
             Xrs.MoveFirst()
         End If
