@@ -421,6 +421,7 @@ Public Class FormCorrispettiviOrario
         Dim StringaSql(10) As String
         Dim StringaSqlTB(10) As String
         Dim App As String
+        If Progressivo = 0 Then Exit Sub
         If Trasparente = True Then
             App = "T"
         End If

@@ -46,7 +46,7 @@ Public Class FINTScadenze
         ' The date range applies only when both fields hold valid dates; otherwise no date filter
         ' is added.
         If VDATAAZIONE.Text <> "" And VDATAAZIONE2.Text <> "" And IsDate(VDATAAZIONE.Text) And IsDate(VDATAAZIONE2.Text) Then
-            StringaSQL = StringaSQL & " And FDATAAZIONE >= #" & VDATAAZIONE.Text & "# And FDATAAZIONE <= #" & VDATAAZIONE2.Text & "# "
+            StringaSQL = StringaSQL & " And FDATAAZIONE >= " & DataConv(CDate(VDATAAZIONE.Text)) & " And FDATAAZIONE <= " & DataConv(CDate(VDATAAZIONE2.Text)) & " "
         End If
 
         StringaSQL = StringaSQL & " Order By FNAZIONE"

@@ -26,6 +26,7 @@ Partial Class FMENU
     Me.GroupBox2 = New System.Windows.Forms.GroupBox()
     Me.ButStampa = New System.Windows.Forms.Button()
     Me.Button7 = New System.Windows.Forms.Button()
+    Me.Button8 = New System.Windows.Forms.Button()
     Me.ListView1 = New System.Windows.Forms.ListView()
     Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
     Me.TabelleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -85,6 +86,7 @@ Partial Class FMENU
     '
     Me.GroupBox2.Controls.Add(Me.ButStampa)
     Me.GroupBox2.Controls.Add(Me.Button7)
+    Me.GroupBox2.Controls.Add(Me.Button8)
     Me.GroupBox2.Location = New System.Drawing.Point(384, 568)
     Me.GroupBox2.Name = "GroupBox2"
     Me.GroupBox2.Size = New System.Drawing.Size(248, 88)
@@ -110,6 +112,10 @@ Partial Class FMENU
     Me.Button7.TabIndex = 1
     Me.Button7.Text = "CALENARIO SCADENZE"
     Me.Button7.UseVisualStyleBackColor = True
+    Me.Button8.Location = New System.Drawing.Point(8, 56)
+    Me.Button8.Name = "Button8"
+    Me.Button8.Size = New System.Drawing.Size(232, 24)
+    Me.Button8.Text = "INTERROGAZIONE AZIONI CORRETTIVE"
     '
     'ListView1
     '
@@ -320,6 +326,7 @@ Partial Class FMENU
   Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
   Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
   Friend WithEvents Button7 As System.Windows.Forms.Button
+  Friend WithEvents Button8 As System.Windows.Forms.Button
   Friend WithEvents ButFINE As System.Windows.Forms.Button
   Public WithEvents ListView1 As System.Windows.Forms.ListView
   Friend WithEvents Button11 As System.Windows.Forms.Button

@@ -51,7 +51,7 @@ Public Class FMENU
         DBCerca()
     End Sub
 
-  Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
     FINTScadenze.Show()
   End Sub
 
@@ -66,7 +66,7 @@ Public Class FMENU
     anno = Year(Dataggmmaa)
     x = Month(Dataggmmaa)
     mese = x.ToString.PadLeft(2, "0")
-    x = Day(Dataggmmaa)
+    x = DateAndTime.Day(Dataggmmaa)
     Giorno = x.ToString.PadLeft(2, "0")
     Select Case TipoConnessione
       Case "SQL"

@@ -50,14 +50,14 @@ Public Class FScadCantieri
 
 
   End Sub
-  Sub ControllaCampi()
+  Function ControllaCampi() As Boolean
     If VNrScadenza.Text.Trim() = "" Then
       MsgBox("Attenzione Inserire Numero Di Scadenza")
-      Exit Sub
+      Exit Function
     End If
     If VNrScadenza.Text.Trim() = "" Then
       MsgBox("Attenzione Inserire la Data Scadenza")
-      Exit Sub
+      Exit Function
     End If
 
     VNrScadenza.Text = NoNULL(VNrScadenza.Text, "A")
@@ -75,8 +75,8 @@ Public Class FScadCantieri
     VggAnticipo.Text = NoNULL(VggAnticipo.Text, "N")
     VdataChiusura.Text = FormData(VdataChiusura.Text)
     '=================================
-
-  End Sub
+    ControllaCampi = True
+  End Function
   Sub SbiancaCampi()
     '='=================================
     VNrScadenza.Text = ""
@@ -102,7 +102,7 @@ Public Class FScadCantieri
     SQLLeggi(Me, "SCADENZIARIO0F", Kcampo, Kvalore, 0, "SI", 92)
   End Sub
   Sub RegistraCampi()
-    ControllaCampi()
+    If Not ControllaCampi() Then Exit Sub
     Kcampo(0) = "NrScadenza"
     Kvalore(0) = VNrScadenza.Text
     SQLScrivi(Me, "SCADENZIARIO0F", Kcampo, Kvalore, 0)

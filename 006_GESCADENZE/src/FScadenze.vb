@@ -63,16 +63,16 @@ Public Class FScadenze
 
     End Sub
 
-    Sub ControllaCampi()
+    Function ControllaCampi() As Boolean
 
         If VNrScadenza.Text.Trim = "" Then
             MsgBox("Attenzione Inserire Numero Di Scadenza")
-            Exit Sub
+            Exit Function
         End If
 
         If VNrScadenza.Text.Trim = "" Then
             MsgBox("Attenzione Inserire la Data Scadenza")
-            Exit Sub
+            Exit Function
         End If
 
         VNrScadenza.Text = NoNULL(VNrScadenza.Text, "A")
@@ -83,8 +83,8 @@ Public Class FScadenze
         Vcliente.Text = NoNULL(Vcliente.Text, "A")
         VggAnticipo.Text = NoNULL(VggAnticipo.Text, "N")
         VdataChiusura.Text = FormData(VdataChiusura.Text)
-
-    End Sub
+        ControllaCampi = True
+    End Function
 
     Sub SbiancaCampi()
         Vcantiere.Text = ""
@@ -109,7 +109,7 @@ Public Class FScadenze
     Sub RegistraCampi()
 
         ' Normalizes the field text first, so the key and the write use the rewritten values.
-        ControllaCampi()
+        If Not ControllaCampi() Then Exit Sub
 
         Kcampo(0) = "NrScadenza"
         Kvalore(0) = VNrScadenza.Text

@@ -44,8 +44,8 @@ Public Class Fcalendario
             Appuntamento.AllDayEvent = True
             ' Only the date part is kept. The appointment runs from midnight to 01:00 on the due
             ' day.
-            Appuntamento.Start = New Date(Year(T1.Fields("FdataScadenza").Value), Month(T1.Fields("FdataScadenza").Value), Day(T1.Fields("FdataScadenza").Value), 0, 0, 0)
-            Appuntamento.End = New Date(Year(T1.Fields("FdataScadenza").Value), Month(T1.Fields("FdataScadenza").Value), Day(T1.Fields("FdataScadenza").Value), 1, 0, 0)
+            Appuntamento.Start = New Date(Year(T1.Fields("FdataScadenza").Value), Month(T1.Fields("FdataScadenza").Value), DateAndTime.Day(T1.Fields("FdataScadenza").Value), 0, 0, 0)
+            Appuntamento.End = New Date(Year(T1.Fields("FdataScadenza").Value), Month(T1.Fields("FdataScadenza").Value), DateAndTime.Day(T1.Fields("FdataScadenza").Value), 1, 0, 0)
 
             ' Days from today to the due date, e.g. due in 3 days gives 3 and Gold. The five bands
             ' below do not overlap, so exactly one colour applies.
@@ -75,8 +75,8 @@ Public Class Fcalendario
         ind = InStr(e.Appointment.Text, "Nr.", CompareMethod.Text)
 
         ' The six digits are read from the first "Nr." in the text, matched in any case, so the
-        ' text must keep the format built in CercaScadenze. Val ignores the trailing space.
-        NumeroScadenza = Val(e.Appointment.Text.Substring(ind + 4, 6))
+        ' text must keep the format built in CercaScadenze.
+        NumeroScadenza = Val(e.Appointment.Text.Substring(ind + 3, 6))
 
         Kcampo(0) = "NrScadenza"
         Kvalore(0) = NumeroScadenza
@@ -140,7 +140,7 @@ Public Class Fcalendario
 
         ind = InStr(e.Appointment.Text, "Nr.", CompareMethod.Text)
 
-        NumeroScadenza = Val(e.Appointment.Text.Substring(ind + 4, 6))
+        NumeroScadenza = Val(e.Appointment.Text.Substring(ind + 3, 6))
 
         Kcampo(0) = "NrScadenza"
         Kvalore(0) = NumeroScadenza
@@ -185,7 +185,7 @@ Public Class Fcalendario
 
         ind = InStr(e.Appointment.Text, "Nr.", CompareMethod.Text)
 
-        NumeroScadenza = Val(e.Appointment.Text.Substring(ind + 4, 6))
+        NumeroScadenza = Val(e.Appointment.Text.Substring(ind + 3, 6))
 
         Kcampo(0) = "NrScadenza"
         Kvalore(0) = NumeroScadenza

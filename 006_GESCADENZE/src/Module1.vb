@@ -65,7 +65,7 @@ Module Module1
         Dim XGG As String
         XAA = CStr(Year(Dataggmmaa))
         XMM = Month(Dataggmmaa).ToString.PadLeft(2, "0")
-        XGG = Day(Dataggmmaa).ToString.PadLeft(2, "0")
+        XGG = DateAndTime.Day(Dataggmmaa).ToString.PadLeft(2, "0")
         Select Case TipoConnessione
             Case "SQL"
                 XData = "CONVERT(DATETIME, '" & XAA & "-" & XMM & "-" & XGG & " 00:00:00', 102)"
@@ -459,7 +459,7 @@ L0:
         CheckData = "00.00.00"
         FormData = "00.00.00"
         If Left(xData, 1) >= "0" And Left(xData, 1) <= "9" Then
-            If xData = "0.00.00" Then xData = "00.00.00"
+            If xData = "0.00.00" Or xData = "00:00:00" Then xData = "00.00.00"
             ' trovato un numere
             If Mid(xData, 3, 1) <> "/" And Mid(xData, 3, 1) <> "/" And Mid(xData, 3, 1) <> "." And Mid(xData, 3, 1) <> "." Then
 
