@@ -57,9 +57,9 @@ Public Class FormAcquistatoDaPagare
             ' "01/03/" followed by the year: day, then month, then year.
             Mese = I.ToString.PadLeft(2, "0")
             Wdata = "01/" & "" & Mese & "/" & VANNO.Text.Trim
-            ' The upper bound is the day GGMESE returns for this month. Both bounds are inclusive
+            ' The upper bound is the last day of this month in VANNO. Both bounds are inclusive
             ' (>= and <=), so an invoice dated on either end counts.
-            WdataD = GGMESE(Mese) & "" & "/" & Mese & "/" & VANNO.Text.Trim
+            WdataD = Date.DaysInMonth(VANNO.Text, Mese) & "" & "/" & Mese & "/" & VANNO.Text.Trim
 
 
             VAppoFatt(I) = 0
@@ -126,7 +126,7 @@ Public Class FormAcquistatoDaPagare
 
             Mese = I.ToString.PadLeft(2, "0")
             Wdata = "01/" & "" & Mese & "/" & VANNO.Text.Trim
-            WdataD = GGMESE(Mese) & "" & "/" & Mese & "/" & VANNO.Text.Trim
+            WdataD = Date.DaysInMonth(VANNO.Text, Mese) & "" & "/" & Mese & "/" & VANNO.Text.Trim
 
             VAppoPagato(I) = 0
 

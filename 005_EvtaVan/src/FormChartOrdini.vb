@@ -206,14 +206,14 @@ Public Sub CompilaSQL()
     ' Clears last search's monthly totals, so months with no rows chart as 0.
     Array.Clear(ArrMesiT2, 0, ArrMesiD.Length)
 
-    ' One query per month. The range runs from day 01 to the day GGMESE returns for that month, in
+    ' One query per month. The range runs from day 01 to the last day of that month, in
     ' the year typed in VANNO.
     For XnumMese = 1 To 12
         XmeseX = XnumMese.ToString.PadLeft(2, "0")
         XdataW = "01" & "/" & XmeseX & "/" & VANNO.Text.Trim
         Dim bufferUtil As String
 
-        bufferUtil = GGMESE(CInt(XmeseX)) & "/" & XmeseX & "/" & VANNO.Text.Trim
+        bufferUtil = Date.DaysInMonth(VANNO.Text, XnumMese) & "/" & XmeseX & "/" & VANNO.Text.Trim
 
         M = "SELECT RIGORDC0F.BDANNO, SUM(RIGORDC0F.BDVALORE) as Qta1 "
         M = M + "FROM RIGORDC0F "

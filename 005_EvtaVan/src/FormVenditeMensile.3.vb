@@ -150,7 +150,7 @@ Partial Public Class FormVenditeMensile
             ' The month as two digits, for example 3 becomes "03".
             StrNomeMese = MeseCorrente.ToString.PadLeft(2, CChar("0"))
             ' Only the first month starts on the Vdata1 day and only the last month ends on the
-            ' Vdata2 day. With "15/03", "10/05" and 2023, the ranges are 15/03/2023 to GGMESE(3),
+            ' Vdata2 day. With "15/03", "10/05" and 2023, the ranges are 15/03/2023 to 31/03/2023,
             ' the whole of April, and 01/05/2023 to 10/05/2023.
             If MeseCorrente = NumDaData AndAlso Vdata1.Text <> "__/__" AndAlso Vdata1.Text <> "" AndAlso Vdata1.Text.Trim <> "/" Then
                 DataDa = Mid(Vdata1.Text, 1, 2).ToString.PadLeft(2, CChar("0"))
@@ -160,7 +160,7 @@ Partial Public Class FormVenditeMensile
             If MeseCorrente = NumAData AndAlso Vdata2.Text <> "__/__" AndAlso Vdata2.Text <> "" AndAlso Vdata2.Text.Trim <> "/" Then
                 DataA = Mid(Vdata2.Text, 1, 2).ToString.PadLeft(2, CChar("0"))
             Else
-                DataA = GGMESE(CInt(StrNomeMese))
+                DataA = Date.DaysInMonth(Anno, CInt(StrNomeMese))
             End If
             DataDa = DataDa & "/" & StrNomeMese & "/" & Anno
             DataA = DataA & "/" & StrNomeMese & "/" & Anno

@@ -85,10 +85,10 @@ Public Class FormVendutoDaIncassare
             ElementoMese = ico.ToString.PadLeft(2, "0")
 
             ' The dates are built day/month/year. For ico = 3 the range starts at 01/03 and ends
-            ' at the day GGMESE returns for "03", followed by the VANNO year.
+            ' at the last day of March in the VANNO year.
             datainiziomese = "01" + "/" + ElementoMese + "/" + VANNO.Text.Trim
 
-            datafinemese = GGMESE(ElementoMese) & "/" & ElementoMese & "/" & VANNO.Text.Trim
+            datafinemese = Date.DaysInMonth(VANNO.Text, ElementoMese) & "/" & ElementoMese & "/" & VANNO.Text.Trim
 
             VvaloriFatturato(ico) = 0
 
@@ -158,7 +158,7 @@ Public Class FormVendutoDaIncassare
 
             datainiziomese = "01" + "/" + ElementoMese + "/" + VANNO.Text.Trim
 
-            datafinemese = GGMESE(ElementoMese) & "/" & ElementoMese & "/" & VANNO.Text.Trim
+            datafinemese = Date.DaysInMonth(VANNO.Text, ElementoMese) & "/" & ElementoMese & "/" & VANNO.Text.Trim
 
             VValoriIncassato(ico) = 0
 

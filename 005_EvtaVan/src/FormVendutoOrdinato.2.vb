@@ -100,7 +100,7 @@ Partial Public Class FormVenditeSettimana
             Mmm = xMese.ToString.PadLeft(2, "0")
             ' Only the first month starts on Vdata1's day and only the last month ends on Vdata2's
             ' day. For example, 15/03 to 10/05 queries 15/03 onward, then April from 01/04, then
-            ' May up to 10/05. Other months end on the day GGMESE gives for the month.
+            ' May up to 10/05. Other months end on their last day in VANNO.
             If xMese = x AndAlso Vdata1.Text <> "__/__/____" Then
                 Dim pp As Integer
                 pp = DateAndTime.Day(CType(Vdata1.Text, Date))
@@ -114,7 +114,7 @@ Partial Public Class FormVenditeSettimana
 
                 a = (pp).ToString.PadLeft(2, "0")
             Else
-                a = GGMESE(CInt(Mmm))
+                a = Date.DaysInMonth(VANNO.Text, CInt(Mmm))
             End If
             ' Bounds are built as dd/MM/yyyy text and turned into SQL date literals by DataConv.
             Da = Gg & "/" & Mmm & "/" & VANNO.Text

@@ -108,7 +108,7 @@ Partial Public Class FormVenditeSettimana
         Dim XRICERCASPECIFICA As String
         XRICERCASPECIFICA = "SELECT CLIENTI.[cod cliente], CLIENTI.[ragione sociale], CLIENTI.indirizzo, CLIENTI.cap, CLIENTI.città "
         XRICERCASPECIFICA = XRICERCASPECIFICA & " From CLIENTI "
-        If Trim(VCodCli1.Text.Trim) = "" Then
+        If Trim(VCodCli1.Text.Trim) <> "" Then
             XRICERCASPECIFICA = XRICERCASPECIFICA & " Where (CLIENTI.[ragione sociale] Like '" & Trim(VCodCli1.Text) & "%' ) "
         End If
         XRICERCASPECIFICA = XRICERCASPECIFICA & " Order by CLIENTI.[ragione sociale]"
@@ -126,7 +126,7 @@ Partial Public Class FormVenditeSettimana
         Dim XRICERCASPECIFICA As String
         XRICERCASPECIFICA = "SELECT CLIENTI.[cod cliente], CLIENTI.[ragione sociale], CLIENTI.indirizzo, CLIENTI.cap, CLIENTI.città "
         XRICERCASPECIFICA = XRICERCASPECIFICA & " From CLIENTI "
-        If Trim(VCodCli2.Text.Trim) = "" Then
+        If Trim(VCodCli2.Text.Trim) <> "" Then
             XRICERCASPECIFICA = XRICERCASPECIFICA & " Where (CLIENTI.[ragione sociale] Like '" & Trim(VCodCli2.Text) & "%' ) "
         End If
         XRICERCASPECIFICA = XRICERCASPECIFICA & " Order by CLIENTI.[ragione sociale]"
@@ -144,7 +144,7 @@ Partial Public Class FormVenditeSettimana
         Dim XRICERCASPECIFICA As String
         XRICERCASPECIFICA = "SELECT [ARTICOLI MAGAZZINO].[cod articolo], [ARTICOLI MAGAZZINO].[nome articolo] "
         XRICERCASPECIFICA = XRICERCASPECIFICA & " FROM [ARTICOLI MAGAZZINO] "
-        If Trim(CodParte1.Text.Trim) = "" Then
+        If Trim(CodParte1.Text.Trim) <> "" Then
             XRICERCASPECIFICA = XRICERCASPECIFICA & " Where ([ARTICOLI MAGAZZINO].[nome articolo] Like '" & Trim(CodParte1.Text) & "%' ) "
         End If
         XRICERCASPECIFICA = XRICERCASPECIFICA & " Order by [ARTICOLI MAGAZZINO].[nome articolo]"
@@ -162,7 +162,7 @@ Partial Public Class FormVenditeSettimana
         Dim XRICERCASPECIFICA As String
         XRICERCASPECIFICA = "SELECT [ARTICOLI MAGAZZINO].[cod articolo], [ARTICOLI MAGAZZINO].[nome articolo] "
         XRICERCASPECIFICA = XRICERCASPECIFICA & " FROM [ARTICOLI MAGAZZINO] "
-        If Trim(Codparte2.Text.Trim) = "" Then
+        If Trim(Codparte2.Text.Trim) <> "" Then
             XRICERCASPECIFICA = XRICERCASPECIFICA & " Where ([ARTICOLI MAGAZZINO].[nome articolo] Like '" & Trim(Codparte2.Text) & "%' ) "
         End If
         XRICERCASPECIFICA = XRICERCASPECIFICA & " Order by [ARTICOLI MAGAZZINO].[nome articolo]"

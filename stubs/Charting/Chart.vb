@@ -33,6 +33,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             DoubleBuffered = True
             ResizeRedraw = True
             BackColor = Color.White
+            AddHandler Modifiche.Cambiato, AddressOf Ridisegna
+        End Sub
+
+        Private Sub Ridisegna()
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            RemoveHandler Modifiche.Cambiato, AddressOf Ridisegna
+            MyBase.Dispose(disposing)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -4,6 +4,15 @@ Imports System.Collections.ObjectModel
 Imports System.Drawing
 
 Namespace System.Windows.Forms.DataVisualization.Charting
+    ''' <summary>Tells every chart that its series, points, legends or titles changed, so that it draws again.</summary>
+    Friend Module Modifiche
+        Friend Event Cambiato()
+
+        Friend Sub Notifica()
+            RaiseEvent Cambiato()
+        End Sub
+    End Module
+
     Public MustInherit Class ChartNamedElement
         Public Property Name As String = ""
     End Class
@@ -11,6 +20,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     ''' <summary>A collection of named parts, reached by index or by name.</summary>
     Public Class ChartNamedElementCollection(Of T As ChartNamedElement)
         Inherits Collection(Of T)
+
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
+            MyBase.InsertItem(index, item)
+            Modifiche.Notifica()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            Modifiche.Notifica()
+        End Sub
 
         Default Public Overloads ReadOnly Property Item(name As String) As T
             Get
@@ -146,6 +165,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class DataPointCollection
         Inherits Collection(Of DataPoint)
+
+        Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
+            MyBase.InsertItem(index, item)
+            Modifiche.Notifica()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            Modifiche.Notifica()
+        End Sub
 
         ''' <summary>Adds a point with this Y value; its X is its position (1, 2, ...). Returns its index.</summary>
         Public Function AddY(yValue As Double) As Integer
