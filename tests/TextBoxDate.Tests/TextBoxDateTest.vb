@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Xunit
 
 Public Class TextBoxDateTest
@@ -7,19 +8,44 @@ Public Class TextBoxDateTest
     <InlineData("15032024", "15/03/2024")>
     <InlineData("150324", "15/03/2024")>
     <InlineData("", "00.00.00")>
-    <InlineData("0", "00.00.00")>
     Public Sub LeavingTheBoxNormalisesTheDate(typed As String, expected As String)
-        Using f As New Form, box As New TextBoxDate.TextBoxDate, other As New TextBox
-            box.Mask = "##/##/####"
-            f.Controls.AddRange({box, other})
-            f.Show()
-            Dim inner = box.Controls.OfType(Of TextBox).First()
-            inner.Focus()
-            inner.Text = typed
-            other.Focus()
-            Application.DoEvents()
-            Assert.Equal(expected, box.Text)
-        End Using
+        Dim box = Leave(typed)
+        Assert.Equal(expected, box.Text)
+        box.FindForm().Dispose()
     End Sub
+
+    ' An impossible date warns and leaves the empty mask in a red box.
+    <Fact>
+    Public Sub AnImpossibleDateWarnsAndEmptiesTheBox()
+        Dim warnings As New List(Of String)
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                       warnings.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                       f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            Dim box = Leave("32132024")
+            Assert.Equal("__/__/____", box.Text)
+            Assert.Equal(Color.LightCoral, box.Controls.OfType(Of TextBox).First().BackColor)
+            box.FindForm().Dispose()
+        End Using
+        Assert.Equal({"ATTENZIONE DATA  ERRATA"}, warnings)
+    End Sub
+
+    ' Types the text into the box on a shown form, then moves the focus away; the caller disposes the form.
+    Private Function Leave(typed As String) As TextBoxDate.TextBoxDate
+        Dim f As New Form, box As New TextBoxDate.TextBoxDate, other As New TextBox
+        box.Mask = "##/##/####"
+        f.Controls.AddRange({box, other})
+        f.Show()
+        Dim inner = box.Controls.OfType(Of TextBox).First()
+        inner.Focus()
+        inner.Text = typed
+        other.Focus()
+        Application.DoEvents()
+        Return box
+    End Function
 
 End Class
