@@ -1765,7 +1765,7 @@ Partial Class FormVenditeSettimana
         '
         Me.FolderBrowserDialog.RootFolder = System.Environment.SpecialFolder.MyComputer
         '
-        'FormVendutoOrdinato
+        'FormVenditeSettimana
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -1774,7 +1774,7 @@ Partial Class FormVenditeSettimana
         Me.Controls.Add(Me.VTIPOAPPLICAZIONE)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.SizableToolWindow
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.Name = "FormVendutoOrdinato"
+        Me.Name = "FormVenditeSettimana"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Analisi Venduto su Ordinato"
