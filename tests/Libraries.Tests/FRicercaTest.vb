@@ -4,7 +4,6 @@ Imports MyRicerca
 ' 004's lookup dialog as 006 FScadenze opens it on SCADENZIARIO0F (a number, dates and text columns).
 Public Class FRicercaTest
     Private ReadOnly Db As ADODB.Connection = TestDb.Connect("Dati.mdb",
-        "CREATE TABLE IF NOT EXISTS SCADENZIARIO0F (NrScadenza INTEGER, FdataScadenza DATETIME, FTipoScadenza TEXT COLLATE NOCASE, Fdescrizione TEXT COLLATE NOCASE, Fcliente TEXT COLLATE NOCASE, Fcantiere TEXT COLLATE NOCASE, FDATACHIUSURA DATETIME, MacroGruppo TEXT COLLATE NOCASE)",
         "INSERT INTO SCADENZIARIO0F (NrScadenza, FdataScadenza, FTipoScadenza, Fdescrizione, Fcliente, Fcantiere, FDATACHIUSURA, MacroGruppo) VALUES " &
         "(10, '2024-03-15 00:00:00', 'TASSE', 'Bollo auto', 'ROSSI', 'C1', '1899-12-30 00:00:00', 'GENERALE'), " &
         "(2, '2024-01-31 00:00:00', 'AFFITTO', 'Ufficio', 'BIANCHI', NULL, '1899-12-30 00:00:00', 'GENERALE'), " &

@@ -4,12 +4,6 @@ Imports MyRicercaArticoli
 ' 001's article lookup as 005 FormVenditeClasse opens it: a code box and the articles database.
 Public Class FricercaArticoliTest
     Private ReadOnly Db As ADODB.Connection = TestDb.Connect("Dati.mdb",
-        "CREATE TABLE IF NOT EXISTS [ARTICOLI MAGAZZINO] ([cod articolo] TEXT COLLATE NOCASE, [nome articolo] TEXT COLLATE NOCASE, [cod categoria] TEXT COLLATE NOCASE, CodCat_1 TEXT COLLATE NOCASE, CodCat_2 TEXT COLLATE NOCASE, [cod fornitore] TEXT COLLATE NOCASE, [cod marca] TEXT COLLATE NOCASE)",
-        "CREATE TABLE IF NOT EXISTS MARCHE ([cod marca] TEXT COLLATE NOCASE)",
-        "CREATE TABLE IF NOT EXISTS FORNITORI ([cod fornitore] TEXT COLLATE NOCASE, [rag sociale fornitore] TEXT COLLATE NOCASE)",
-        "CREATE TABLE IF NOT EXISTS [CATEGORIE MERCEOLOGICHE] ([cod categoria] TEXT COLLATE NOCASE, descrizione TEXT COLLATE NOCASE)",
-        "CREATE TABLE IF NOT EXISTS TabellaIperCategorie (CodIperCategoria TEXT COLLATE NOCASE)",
-        "CREATE TABLE IF NOT EXISTS [X TABELLA MACROCATEGORIE] (macrocategoria TEXT COLLATE NOCASE, DescMacro TEXT COLLATE NOCASE)",
         "INSERT INTO [ARTICOLI MAGAZZINO] ([cod articolo], [nome articolo], [cod categoria], CodCat_2, [cod fornitore]) VALUES " &
         "('AB2', 'Dado M6', 'MINU', 'FERR', 'F1'), ('AB1', 'Vite M6', 'MINU', 'FERR', 'F1'), ('XAB', 'Vite lunga', NULL, NULL, NULL)",
         "INSERT INTO [CATEGORIE MERCEOLOGICHE] ([cod categoria], descrizione) VALUES ('MINU', 'Minuteria')",
