@@ -3,7 +3,7 @@
 # Prints one closing line "N passed, N failed"; exits non-zero when the build or a test fails.
 set -u
 cd "$(dirname "$0")"
-[ -n "${DISPLAY:-}" ] || exec xvfb-run -a -s "-screen 0 1280x1024x24" "$0" "$@"
+[ -n "${DISPLAY:-}" ] || exec xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" "$0" "$@"
 export LANG=it_IT.UTF-8
 dotnet build Suite.slnx -v q -nologo 2>&1 | grep -E "error|Warn|Build succeeded|Time Elapsed" | grep -v "warning" 
 [ "${PIPESTATUS[0]}" -eq 0 ] || { echo "build failed"; echo "0 passed, 1 failed"; exit 1; }
