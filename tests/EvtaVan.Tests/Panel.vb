@@ -1,6 +1,4 @@
-Imports System.Reflection
 Imports EvtaVan
-Imports Microsoft.Data.Sqlite
 
 ' Behind the licence: the module state FControlPanel.Form1_Load sets once Geconnect grants it (DB1 on the company's
 ' file, DB2 on the server folder's EvtaVan.MDB, TipoConnessione, User, Ditta, ServerDir), each file a temp one made
@@ -44,49 +42,7 @@ Public MustInherit Class Panel
 
     ''' <summary>The CFGPANEL0F rows of an application in EvtaVan.MDB, each row's values joined by "|".</summary>
     Protected Function Saved(application As String, columns As String) As String()
-        Dim r As New List(Of String)
-        Using c As New SqliteConnection("Data Source=" & Server), cmd = c.CreateCommand()
-            c.Open()
-            cmd.CommandText = "SELECT " & columns & " FROM CFGPANEL0F WHERE FAPPLICAZ = $a ORDER BY FPROGR"
-            cmd.Parameters.AddWithValue("$a", application)
-            Using rd = cmd.ExecuteReader()
-                While rd.Read()
-                    r.Add(String.Join("|", Enumerable.Range(0, rd.FieldCount).Select(Function(i) Convert.ToString(rd.GetValue(i)))))
-                End While
-            End Using
-        End Using
-        Return r.ToArray()
-    End Function
-
-    ''' <summary>
-    ''' Runs act while a timer answers each modal window it opens: a message box with OK (its text is returned), any
-    ''' other dialog through answer (or it is closed).
-    ''' </summary>
-    Protected Shared Function Modal(act As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
-        Dim texts As New List(Of String)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-                                       Dim text = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                       If text Is Nothing AndAlso answer IsNot Nothing Then answer(f) Else texts.Add(If(text Is Nothing, f.GetType().Name, CStr(text.GetValue(f))))
-                                       If f.Visible Then f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
-        Return texts
-    End Function
-
-    ''' <summary>Raises a control's event through its On(name) method, as the mouse or keyboard would.</summary>
-    Protected Shared Sub Raise(c As Object, name As String, Optional e As EventArgs = Nothing)
-        e = If(e, EventArgs.Empty)
-        c.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
-    ''' <summary>A form's control or member that the form keeps Private (the charts).</summary>
-    Protected Shared Function Member(f As Object, name As String) As Object
-        Return f.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
+        Return Rows(Server, "SELECT " & columns & " FROM CFGPANEL0F WHERE FAPPLICAZ = $1 ORDER BY FPROGR", application)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

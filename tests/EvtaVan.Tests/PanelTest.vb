@@ -59,7 +59,7 @@ Public Class PanelTest
         Member(f, "VdesMArca").Text = "guc"
         Dim listed As String() = Nothing
         Modal(Sub() Raise(Member(f, "Button9"), "Click"),
-              Sub(d As Object)
+              answer:=Sub(d As Object)
                   Dim lv As ListView = d.ListView1
                   listed = lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
                   lv.Items(0).Selected = True

@@ -59,7 +59,7 @@ Public Class ScadenzeTest
         Dim window = Forms.FMENU.ListView1.Handle ' selecting needs the list's window (FMENU stays unshown: its Load ends the process)
         Forms.FMENU.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(5).Text = CStr(nr)).Selected = True
         Raise(Forms.FMENU.ListView1, "DoubleClick")
-        Dim f = Application.OpenForms(form), c = Function(n As String) Part(f, n)
+        Dim f = Application.OpenForms(form), c = Function(n As String) Member(f, n)
         Assert.Equal({CStr(nr), text, Today.AddDays(days).ToString("dd/MM/yyyy")}, {c("VNrScadenza").Text, c("Vdescrizione").Text, c("VdataScadenza").Text})
     End Sub
 
@@ -67,7 +67,7 @@ Public Class ScadenzeTest
     <InlineData("Button1", "GENERALE")>
     <InlineData("Button2", "CANTIERI")>
     Public Sub ANewDeadlineWithItalianDatesReadsBackTheSameAndSavesAgain(button As String, group As String)
-        Dim f = Menu(button), c = Function(n As String) Part(f, n)
+        Dim f = Menu(button), c = Function(n As String) Member(f, n)
         Raise(c("BNUOVO"), "Click")
         Assert.Equal("123457", c("VNrScadenza").Text)
         c("VdataScadenza").Text = "15/03/2025"
@@ -90,7 +90,7 @@ Public Class ScadenzeTest
     <InlineData("Button1", "3", "Bollo auto")>
     <InlineData("Button2", "123456", "Collaudo")>
     Public Sub LookupLoadsTheChosenDeadlineOfTheFormsGroup(button As String, nr As String, text As String)
-        Dim f = Menu(button), c = Function(n As String) Part(f, n)
+        Dim f = Menu(button), c = Function(n As String) Member(f, n)
         Dim listed As String() = Nothing
         Modal(Sub() Raise(c("ButCerca"), "Click"), answer:=Sub(d)
                                                            Dim r = DirectCast(d, MyRicerca.FRicerca)
@@ -107,7 +107,7 @@ Public Class ScadenzeTest
     <InlineData("Button1", 3, DialogResult.No, 1)>
     <InlineData("Button2", 123456, DialogResult.Yes, 0)>
     Public Sub DeleteRemovesTheDeadlineOnlyWhenConfirmed(button As String, nr As Integer, reply As DialogResult, left As Integer)
-        Dim f = Menu(button), c = Function(n As String) Part(f, n)
+        Dim f = Menu(button), c = Function(n As String) Member(f, n)
         c("VNrScadenza").Text = CStr(nr)
         Raise(c("VNrScadenza"), "KeyDown", New KeyEventArgs(Keys.Enter))
         Assert.Equal({" VUOI VERAMENTE CANCELLARE ?"}, Modal(Sub() Raise(c("BCANCELLA"), "Click"), reply))
@@ -119,7 +119,7 @@ Public Class ScadenzeTest
     <InlineData("Button1")>
     <InlineData("Button2")>
     Public Sub SavingWithoutANumberAsksForItAndSavesNothing(button As String)
-        Dim f = Menu(button), c = Function(n As String) Part(f, n)
+        Dim f = Menu(button), c = Function(n As String) Member(f, n)
         c("Vdescrizione").Text = "Senza numero"
         Assert.Equal({"Attenzione Inserire Numero Di Scadenza"}, Modal(Sub() Raise(c("BREGISTRA"), "Click")))
         Assert.Equal(5, Rows("SELECT * FROM SCADENZIARIO0F").Length)
@@ -129,7 +129,7 @@ Public Class ScadenzeTest
     <InlineData("TabellaScadenzeGeneraliToolStripMenuItem", "GENERALE", "01 02")>
     <InlineData("GestioneTabellaUtentiToolStripMenuItem", "ABILITAZIONI", "ADMIN")>
     Public Sub TablesListSaveReadAndDeleteRowsOfTheirKind(item As String, kind As String, keys As String)
-        Dim f = Menu(item), c = Function(n As String) Part(f, n)
+        Dim f = Menu(item), c = Function(n As String) Member(f, n)
         Dim listed = Function() String.Join(" ", CType(c("ListView1"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         Assert.Equal(kind, c("VKEY").Text)
         Assert.Equal(keys, listed())

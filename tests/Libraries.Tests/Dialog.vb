@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Drives a lookup dialog as its user does: shown modally, as the programs show it, with input raised on its controls.
 Module Dialog
     ''' <summary>Shows f with ShowDialog, runs act once it is on screen, closes it if still open; rethrows what act threw.</summary>
@@ -17,20 +15,11 @@ Module Dialog
         If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
-    ''' <summary>Raises a control's event through its On(name) method, as the mouse or keyboard would.</summary>
-    Sub Raise(c As Control, name As String, e As EventArgs)
-        c.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     Function Texts(lv As ListView) As String()
         Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function
 
     Function Headers(lv As ListView) As String()
         Return lv.Columns.Cast(Of ColumnHeader).Select(Function(c) c.Text).ToArray()
-    End Function
-
-    Function Cells(item As ListViewItem) As String()
-        Return item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray()
     End Function
 End Module
