@@ -17,8 +17,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Name As String = ""
     End Class
 
-    ''' <summary>A collection of named parts, reached by index or by name.</summary>
-    Public Class ChartNamedElementCollection(Of T As ChartNamedElement)
+    ''' <summary>A collection of chart parts; a change to it makes every chart draw again.</summary>
+    Public Class ChartElementCollection(Of T)
         Inherits Collection(Of T)
 
         Protected Overrides Sub InsertItem(index As Integer, item As T)
@@ -30,6 +30,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             MyBase.ClearItems()
             Modifiche.Notifica()
         End Sub
+    End Class
+
+    ''' <summary>A collection of named parts, reached by index or by name.</summary>
+    Public Class ChartNamedElementCollection(Of T As ChartNamedElement)
+        Inherits ChartElementCollection(Of T)
 
         Default Public Overloads ReadOnly Property Item(name As String) As T
             Get
@@ -164,17 +169,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class DataPointCollection
-        Inherits Collection(Of DataPoint)
-
-        Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
-            MyBase.InsertItem(index, item)
-            Modifiche.Notifica()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            Modifiche.Notifica()
-        End Sub
+        Inherits ChartElementCollection(Of DataPoint)
 
         ''' <summary>Adds a point with this Y value; its X is its position (1, 2, ...). Returns its index.</summary>
         Public Function AddY(yValue As Double) As Integer
