@@ -65,20 +65,42 @@ Namespace ADODB
             Return DBNull.Value
         End Function
 
+        Private Enum Kind
+            Other
+            Text
+            Data
+            YesNo
+            Whole
+            Real
+        End Enum
+
+        ' What a column holds, by its declared type in data/schema.sql (TEXT, DATETIME, BOOLEAN, INTEGER, DOUBLE),
+        ' or for an expression (SUM, Year...) by the storage class of its first value.
+        Private Function KindOf(declType As String) As Kind
+            Dim t = If(declType, "").ToUpperInvariant()
+            If t.Contains("TEXT") Then Return Kind.Text
+            If t.Contains("DATE") Then Return Kind.Data
+            If t.Contains("BOOL") Then Return Kind.YesNo
+            If t.Contains("DOUB") OrElse t.Contains("REAL") Then Return Kind.Real
+            If t.Contains("INT") Then Return Kind.Whole
+            Return Kind.Other
+        End Function
+
         ' A stored value as ADO hands it back, by the column's declared type.
         Function FromSqlite(v As Object, declType As String) As Object
             If v Is Nothing OrElse TypeOf v Is DBNull Then Return DBNull.Value
-            Dim t = If(declType, "").ToUpperInvariant()
-            If t.Contains("DATE") OrElse t.Contains("TIME") Then
-                Dim d As Date
-                If Date.TryParseExact(CStr(v), DateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
-                Return v
-            End If
-            If t.Contains("BOOL") OrElse t = "BIT" OrElse t = "YESNO" Then Return Convert.ToInt64(v, CultureInfo.InvariantCulture) <> 0
-            If t.Contains("CHAR") OrElse t.Contains("TEXT") OrElse t.Contains("CLOB") OrElse t.Contains("MEMO") Then
-                Return Convert.ToString(v, CultureInfo.InvariantCulture)
-            End If
-            If (t.Contains("DOUB") OrElse t.Contains("REAL") OrElse t.Contains("FLOA")) AndAlso TypeOf v Is Long Then Return CDbl(v)
+            Select Case KindOf(declType)
+                Case Kind.Data
+                    Dim d As Date
+                    If Date.TryParseExact(CStr(v), DateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
+                    Return v
+                Case Kind.YesNo
+                    Return Convert.ToInt64(v, CultureInfo.InvariantCulture) <> 0
+                Case Kind.Text
+                    Return Convert.ToString(v, CultureInfo.InvariantCulture)
+                Case Kind.Real
+                    If TypeOf v Is Long Then Return CDbl(v)
+            End Select
             If TypeOf v Is Long Then
                 Dim l = CLng(v)
                 If l >= Integer.MinValue AndAlso l <= Integer.MaxValue Then Return CInt(l)
@@ -90,20 +112,22 @@ Namespace ADODB
         ' A value assigned to a field, coerced to the column's declared type as Jet does (Italian culture, day first).
         Function ToSqlite(v As Object, declType As String) As Object
             If v Is Nothing OrElse TypeOf v Is DBNull Then Return DBNull.Value
-            Dim t = If(declType, "").ToUpperInvariant()
-            If t.Contains("CHAR") OrElse t.Contains("TEXT") OrElse t.Contains("CLOB") OrElse t.Contains("MEMO") Then Return CStr(v)
+            Dim k = KindOf(declType)
+            If k = Kind.Text Then Return CStr(v)
             If TypeOf v Is String AndAlso CStr(v).Trim() = "" Then Return DBNull.Value
-            If t.Contains("DATE") OrElse t.Contains("TIME") Then
-                Dim s = TryCast(v, String)
-                If s IsNot Nothing AndAlso (s = "00.00.00" OrElse s = "00:00:00" OrElse s = "0.00.00") Then v = New Date(1899, 12, 30)
-                If s IsNot Nothing AndAlso Not TypeOf v Is Date Then v = Date.Parse(s, Italian)
-                Return CDate(v).ToString(DateFormat, CultureInfo.InvariantCulture)
-            End If
-            If t.Contains("BOOL") OrElse t = "BIT" OrElse t = "YESNO" Then Return If(CBool(v), 1L, 0L)
-            If t.Contains("INT") Then Return Convert.ToInt64(Convert.ToDouble(v, Italian))
-            If t.Contains("DOUB") OrElse t.Contains("REAL") OrElse t.Contains("FLOA") OrElse t.Contains("NUM") OrElse t.Contains("DEC") Then
-                Return Convert.ToDouble(v, Italian)
-            End If
+            Select Case k
+                Case Kind.Data
+                    Dim s = TryCast(v, String)
+                    If s IsNot Nothing AndAlso (s = "00.00.00" OrElse s = "00:00:00" OrElse s = "0.00.00") Then v = New Date(1899, 12, 30)
+                    If s IsNot Nothing AndAlso Not TypeOf v Is Date Then v = Date.Parse(s, Italian)
+                    Return CDate(v).ToString(DateFormat, CultureInfo.InvariantCulture)
+                Case Kind.YesNo
+                    Return If(CBool(v), 1L, 0L)
+                Case Kind.Whole
+                    Return Convert.ToInt64(Convert.ToDouble(v, Italian))
+                Case Kind.Real
+                    Return Convert.ToDouble(v, Italian)
+            End Select
             Return v
         End Function
     End Module

@@ -45,8 +45,6 @@ Namespace ADODB
                     Dim first = If(Table Is Nothing, 0, 1)
                     For i = first To r.FieldCount - 1
                         Names.Add(r.GetName(i))
-                    Next
-                    For i = first To r.FieldCount - 1
                         Types.Add(DeclaredType(r, i))
                     Next
                     While r.Read()
