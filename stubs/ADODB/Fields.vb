@@ -8,6 +8,12 @@ Namespace ADODB
             Me.Rs = rs
         End Sub
 
+        Public ReadOnly Property Count As Integer
+            Get
+                Return Rs.Names.Count
+            End Get
+        End Property
+
         Default Public ReadOnly Property Item(Index As Object) As Field
             Get
                 Dim s = TryCast(Index, String)

@@ -34,13 +34,9 @@ Namespace CrystalReports.Engine
             If Not (Dati.EOF And Dati.BOF) Then Dati.MoveFirst()
             Do Until Dati.EOF
                 Dim Celle As New List(Of String)
-                Try
-                    ' The stand-in's Fields has no Count: an ordinal past the last column throws.
-                    Do
-                        Celle.Add(Convert.ToString(Dati.Fields(Celle.Count).Value))
-                    Loop
-                Catch ex As IndexOutOfRangeException
-                End Try
+                For i = 0 To Dati.Fields.Count - 1
+                    Celle.Add(Convert.ToString(Dati.Fields(i).Value))
+                Next
                 Righe.Add(String.Join(vbTab, Celle))
                 Dati.MoveNext()
             Loop
