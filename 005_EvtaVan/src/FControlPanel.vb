@@ -569,6 +569,7 @@ Public Class FControlPanel
                 nuovaform9.CodParte1.Text = Kparam(2)
                 nuovaform9.Codparte2.Text = Kparam(3)
                 nuovaform9.VCodCli1.Text = Kparam(4)
+                nuovaform9.VCodCli2.Text = Kparam(5)
                 nuovaform9.VANNO2.Text = Kparam(7)
                 nuovaform9.VANNO3.Text = Kparam(8)
                 nuovaform9.Vclasse1.Text = Kparam(9)
@@ -649,6 +650,8 @@ Public Class FControlPanel
                 nuovaform11.VANNO.Text = Kparam(1)
                 nuovaform11.VCodCli1.Text = Kparam(4)
                 nuovaform11.VCodCli2.Text = Kparam(5)
+                nuovaform11.VANNO2.Text = Kparam(7)
+                nuovaform11.VANNO3.Text = Kparam(8)
                 nuovaform11.Compilasql(Kparam(6))
 
                 If pxSTATO = "T" Then

@@ -104,8 +104,6 @@ Public Class FormChartVendite
 
         Array.Clear(valori, 0, valori.Length) ' azzera tutti i valori prima della ricerca
 
-        ' Each record overwrites valori(1) to valori(12), so after the loop they hold the months
-        ' of the last record read, not a sum over records.
         While MRs.EOF = False
 
             tot = 0
@@ -116,7 +114,7 @@ Public Class FormChartVendite
             For j = 3 To 14
                 tot = tot + MRs.Fields(j).Value
                 i = i + 1
-                valori(i) = MRs.Fields(j).Value
+                valori(i) = valori(i) + MRs.Fields(j).Value
 
                 If valori(i) > vestremo Then
                     vestremo = valori(i)

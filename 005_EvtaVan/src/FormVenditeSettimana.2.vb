@@ -291,9 +291,9 @@ Partial Public Class FormVenditeSettimana
             DataWeek = DateAndTime.DateAdd(DateInterval.Day, Weekday(CDate("01/01/" & VANNO.Text), FirstDayOfWeek.Monday) + 1, CDate("01/01/" & VANNO.Text))
             DataWeek = DateAndTime.DateAdd(DateInterval.Day, 7 * (Nsettimana - 1), DataWeek)
             Da = DataWeek
-            ' The range runs from Da to seven days later, and both ends are included by the >= and
+            ' The range runs from Da to six days later, and both ends are included by the >= and
             ' <= below.
-            a = DateAndTime.DateAdd(DateInterval.Day, 7, Da)
+            a = DateAndTime.DateAdd(DateInterval.Day, 6, Da)
             Vetto = 0
 
 

@@ -369,6 +369,7 @@ Module Module1
     End Function
     Public Function FormData(ByRef xData As String) As String
         FormData = "00.00.00"
+        Pmsg = ""
 
         If Left(xData, 1) >= "0" And Left(xData, 1) <= "9" Then
             If xData = "0.00.00" Then

@@ -62,6 +62,7 @@ Public Class FScadCantieri
 
     VNrScadenza.Text = NoNULL(VNrScadenza.Text, "A")
     VdataScadenza.Text = FormData(VdataScadenza.Text)
+    If Pmsg <> "" Then Exit Function
 
     VTipoScadenza.Text = NoNULL(VTipoScadenza.Text, "A")
     '='=================================
@@ -74,6 +75,7 @@ Public Class FScadCantieri
     '='=================================
     VggAnticipo.Text = NoNULL(VggAnticipo.Text, "N")
     VdataChiusura.Text = FormData(VdataChiusura.Text)
+    If Pmsg <> "" Then Exit Function
     '=================================
     ControllaCampi = True
   End Function

@@ -78,11 +78,13 @@ Public Class FScadenze
         VNrScadenza.Text = NoNULL(VNrScadenza.Text, "A")
         Vcantiere.Text = NoNULL(Vcantiere.Text, "A")
         VdataScadenza.Text = FormData(VdataScadenza.Text)
+        If Pmsg <> "" Then Exit Function
         VTipoScadenza.Text = NoNULL(VTipoScadenza.Text, "A")
         Vdescrizione.Text = NoNULL(Vdescrizione.Text, "A")
         Vcliente.Text = NoNULL(Vcliente.Text, "A")
         VggAnticipo.Text = NoNULL(VggAnticipo.Text, "N")
         VdataChiusura.Text = FormData(VdataChiusura.Text)
+        If Pmsg <> "" Then Exit Function
         ControllaCampi = True
     End Function
 

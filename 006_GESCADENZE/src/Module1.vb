@@ -458,6 +458,7 @@ L0:
         Dim CheckData As String
         CheckData = "00.00.00"
         FormData = "00.00.00"
+        Pmsg = ""
         If Left(xData, 1) >= "0" And Left(xData, 1) <= "9" Then
             If xData = "0.00.00" Or xData = "00:00:00" Then xData = "00.00.00"
             ' trovato un numere

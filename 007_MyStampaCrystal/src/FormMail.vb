@@ -67,6 +67,8 @@ Friend Class FormMail
             MsgBox("INVIO MAIL TERMINATO REGOLARMENTE")
         Catch err As SmtpException
             MsgBox(err.Message)
+        Finally
+            mailObj.Dispose()
         End Try
     End Sub
 

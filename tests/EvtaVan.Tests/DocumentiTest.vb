@@ -34,6 +34,21 @@ Public Class DocumentiTest
     End Sub
 
     <Fact>
+    Public Sub AfterAWrongDateBlankDatesSearchWithoutAMessage()
+        Dim f = CType(Open("FormDocumenti"), FormDOCUMENTI)
+        Raise(f.BotCerca, "Click")
+        f.VDTADOC1.Text = "30/02/2024"
+        Assert.Equal({"ATTENZIONE DATA ' ERRATA"}, Modal(Sub() Raise(f.VDTADOC1, "Leave")))
+        f.VCodCli1.Text = "006"
+        f.VCodCli2.Text = "006"
+        Assert.Empty(Modal(Sub()
+                               Raise(f.Button3, "Click")
+                               Raise(f.Button3, "Click")
+                           End Sub))
+        Assert.Equal({"00.00.00", "2|10/02/2024|BO|BIANCHI|80"}, {f.VDTADOC1.Text}.Concat(Grid(f.DataGridView1)))
+    End Sub
+
+    <Fact>
     Public Sub DocumentiLooksUpTheCustomer()
         Dim f = CType(Open("FormDocumenti"), FormDOCUMENTI)
         Raise(f.BotCerca, "Click")

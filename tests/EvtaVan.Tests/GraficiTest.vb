@@ -11,8 +11,9 @@ Public Class GraficiTest
                     "(4, 2024, 'OC', '2024-03-11 00:00:00', 8, 1000), (5, 2023, 'OC', '2023-01-15 00:00:00', 5, 7)",
                     "INSERT INTO STATV00F (SANNO, ACODICE, CCODICE, Sval1, Sval2, Sval3, Sval4, Sval5, Sval6, Sval7, Sval8, Sval9, Sval10, Sval11, Sval12) VALUES " &
                     "(2024, 'A1', 5, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12), (2024, 'A1', 6, 10, 10, 10, 10, 10, 10, 10, 10, 10, 10, 10, 10), " &
-                    "(2024, 'A1', 9, 500, 500, 500, 500, 500, 500, 500, 500, 500, 500, 500, 500), (2023, 'A1', 5, 9, 9, 9, 9, 9, 9, 9, 9, 9, 9, 9, 9)",
-                    "INSERT INTO ARTICOLI0F (Acodice, Adescrizione, ACodiceFornitore) VALUES ('A1', 'ARTICOLO UNO', 'F1')",
+                    "(2024, 'A1', 9, 500, 500, 500, 500, 500, 500, 500, 500, 500, 500, 500, 500), (2023, 'A1', 5, 9, 9, 9, 9, 9, 9, 9, 9, 9, 9, 9, 9), " &
+                    "(2024, 'A2', 5, 100, 100, 100, 100, 100, 100, 100, 100, 100, 100, 100, 100)",
+                    "INSERT INTO ARTICOLI0F (Acodice, Adescrizione, ACodiceFornitore) VALUES ('A1', 'ARTICOLO UNO', 'F1'), ('A2', 'ARTICOLO DUE', 'F1')",
                     "INSERT INTO TABELLE0F (Ttipo, Tkey, Tdescrizione) VALUES ('TIPO DOCUMENTO', 'OC', 'ORDINE CLIENTE'), ('TIPO DOCUMENTO', 'OF', 'ORDINE FORNITORE')",
                     "INSERT INTO CLIENTI0F (Ccodice, CragSoc1, CragSoc2) VALUES ('5', 'ROSSI SPA', 'MILANO')"})
     End Sub
@@ -40,17 +41,18 @@ Public Class GraficiTest
     End Sub
 
     <Fact>
-    Public Sub ChartVenditeChartsTheMonthsOfTheArticleSales()
+    Public Sub ChartVenditeChartsTheMonthsOfTheArticleSalesSummed()
         Dim f = CType(Open("FormChartVendite"), FormChartVendite)
         Raise(f.BotCerca, "Click")
         f.Vanno1.Text = "2024"
         f.VCodCli1.Text = "5"
         f.VCodCli2.Text = "6"
         f.CodParte1.Text = "A1"
+        f.Codparte2.Text = "A2"
         Raise(f.Button5, "Click")
-        Assert.Equal({11.0, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22}, f.Super2d3dGraph1.Series(0).Cast(Of Double))
-        Assert.Equal("Anno : 2024 Cliente : 5 a Cliente : 6 Articolo : A1 a Articolo : A1", f.Super2d3dGraph1.Title)
-        Assert.Equal({"2024|A1|A1|5|6"}, Saved("FormChartVendite", "FPARAM1, FPARAM3, FPARAM4, FPARAM5, FPARAM6"))
+        Assert.Equal({111.0, 112, 113, 114, 115, 116, 117, 118, 119, 120, 121, 122}, f.Super2d3dGraph1.Series(0).Cast(Of Double))
+        Assert.Equal("Anno : 2024 Cliente : 5 a Cliente : 6 Articolo : A1 a Articolo : A2", f.Super2d3dGraph1.Title)
+        Assert.Equal({"2024|A1|A2|5|6"}, Saved("FormChartVendite", "FPARAM1, FPARAM3, FPARAM4, FPARAM5, FPARAM6"))
     End Sub
 
     <Fact>

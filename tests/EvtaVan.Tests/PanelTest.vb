@@ -12,7 +12,7 @@ Public Class PanelTest
                     "('2024-01-10 00:00:00', 1, 'A1', -2, 10, 'R1'), ('2024-03-05 00:00:00', 2, 'A1', -1, 30, 'R2'), " &
                     "('2024-03-06 00:00:00', 4, 'A1', -5, 100, 'R3'), ('2024-02-07 00:00:00', 1, 'A2', -1, 1000, 'R4'), " &
                     "('2023-03-01 00:00:00', 1, 'A1', -1, 7, 'R5'), ('2024-01-04 00:00:00', 3, 'A1', -1, 1, 'C1'), " &
-                    "('2024-01-12 00:00:00', 3, 'A1', -1, 1, 'C2')",
+                    "('2024-01-10 00:00:00', 3, 'A1', -1, 1, 'C2')",
                     "INSERT INTO MARCHE ([cod marca], marca) VALUES ('PR', 'PRADA'), ('GU', 'GUCCI')",
                     "INSERT INTO TCorrispettivi (RifDoc, Codcli, TotaleCorrispettivo) VALUES ('C1', 1, 100), ('C2', 1, 50)"},
                    "INSERT INTO TABELLE0F (Ttipo, Tkey, Tdescrizione, Tcampo1, Tcampo2, Tcampo3, Tcampo4, Tcampo5, Tcampo6, Tcampo7, Tcampo8, Tcampo9, Tcampo10) VALUES " &
@@ -71,7 +71,7 @@ Public Class PanelTest
 
     <Fact>
     Public Sub VendutoSettimanaSumsTheTakingsPerWeekAndIsRestored()
-        Dim f As Object = Open("FormVenditeSettimana", 1, "2024", 6, "LINE")
+        Dim f As Object = Open("FormVenditeSettimana", 1, "2024", 4, "1", 5, "1", 6, "LINE")
         Assert.Equal("150,00", f.VORTOTALE.Text)
         Assert.Equal({100.0, 50.0}.Concat(Enumerable.Repeat(0.0, 50)), Values(Member(f, "Chart2")))
         Raise(Member(f, "Button6"), "Click")
@@ -82,7 +82,7 @@ Public Class PanelTest
         Dim before = Application.OpenForms.Cast(Of Form).ToList()
         ControlPanel.ApriDOCUMENTI("", "FormVenditeSettimana")
         Dim restored As Object = Application.OpenForms.Cast(Of Form).Except(before).Single()
-        Assert.Equal({"2024", "150,00"}, {restored.VANNO.Text, restored.VORTOTALE.Text})
+        Assert.Equal({"2024", "1", "1", "150,00"}, {restored.VANNO.Text, Member(restored, "VCodCli1").Text, Member(restored, "VCodCli2").Text, restored.VORTOTALE.Text})
         Assert.Equal(New Point(30, 40), restored.Location)
     End Sub
 

@@ -126,6 +126,26 @@ Public Class ScadenzeTest
     End Sub
 
     <Theory>
+    <InlineData("Button1", 3)>
+    <InlineData("Button2", 123456)>
+    Public Sub AnImpossibleDateIsRefusedOnceAndTheNextSavesAreWritten(button As String, nr As Integer)
+        Dim f = Menu(button), c = Function(n As String) Member(f, n)
+        Dim before = Deadline(nr)
+        c("VNrScadenza").Text = CStr(nr)
+        Raise(c("VNrScadenza"), "KeyDown", New KeyEventArgs(Keys.Enter))
+        c("VdataChiusura").Text = "31/02/2027"
+        Assert.Equal({"ATTENZIONE DATA  ERRATA"}, Modal(Sub() Raise(c("BREGISTRA"), "Click")))
+        Assert.Equal(before, Deadline(nr))
+        Assert.Empty(Modal(Sub() Raise(c("BREGISTRA"), "Click"))) ' the closing date left blank
+        Assert.Equal(before, Deadline(nr))
+        c("VdataChiusura").Text = "10/01/2027"
+        Assert.Empty(Modal(Sub() Raise(c("BREGISTRA"), "Click")))
+        Assert.Equal("2027-01-10 00:00:00", Deadline(nr).Single().Split("|"c)(5))
+        Raise(Forms.FMENU.Button11, "Click")
+        Assert.Equal(2, Forms.FMENU.ListView1.Items.Count)
+    End Sub
+
+    <Theory>
     <InlineData("TabellaScadenzeGeneraliToolStripMenuItem", "GENERALE", "01 02")>
     <InlineData("GestioneTabellaUtentiToolStripMenuItem", "ABILITAZIONI", "ADMIN")>
     Public Sub TablesListSaveReadAndDeleteRowsOfTheirKind(item As String, kind As String, keys As String)

@@ -117,30 +117,35 @@ Public Class FStampaTest
     End Sub
 
     <Fact>
-    Public Sub InviaMailSendsTheExportedDocumentToTheSmtpServer()
+    Public Sub InviaMailTwiceSendsTheExportedDocumentEachTimeToTheSmtpServer()
         Dim Server As New TcpListener(IPAddress.Loopback, 25)
         Server.Start()
-        Dim Ricevuto = Threading.Tasks.Task.Run(Function() Smtp(Server))
-        Dim Allegato As String = Nothing
+        Dim Ricevuti = Threading.Tasks.Task.Run(Function() {Smtp(Server), Smtp(Server)})
+        Dim Allegati As New List(Of String)
         Try
-            Esegui(Sub() F.Bmail.PerformClick(),
+            Esegui(Sub()
+                       F.Bmail.PerformClick()
+                       F.Bmail.PerformClick()
+                   End Sub,
                    Sub(Form)
-                       If TypeOf Form Is FormMail AndAlso Allegato Is Nothing Then
-                           Allegato = CType(Form, FormMail).txtAllegato.Text
+                       If TypeOf Form Is FormMail AndAlso Form.Tag Is Nothing Then
+                           Form.Tag = "inviata"
+                           Allegati.Add(CType(Form, FormMail).txtAllegato.Text)
                            Form.BeginInvoke(New MethodInvoker(AddressOf CType(Form, FormMail).BINVIA.PerformClick))
                        ElseIf TypeOf Form IsNot FormMail Then
                            Form.Close()   ' the message boxes that report the sending
                        End If
                    End Sub)
-            Assert.True(Ricevuto.Wait(10000))
+            Assert.True(Ricevuti.Wait(10000))
         Finally
             Server.Stop()
         End Try
-        Assert.Equal(Dir & "Temp\FT7.PDF", Allegato)
-        Dim Mail = Ricevuto.Result
-        Assert.Contains("RCPT TO:<cliente@esempio.it>", Mail)
-        Assert.Contains("Subject: Fattura 7", Mail)
-        Assert.Matches("(?i)content-disposition: attachment; filename=""[^""]*FT7\.PDF""\s+JVBERi0", Mail)  ' a PDF file
+        Assert.Equal({Dir & "Temp\FT7.PDF", Dir & "Temp\FT7.PDF"}, Allegati)
+        For Each Posta In Ricevuti.Result
+            Assert.Contains("RCPT TO:<cliente@esempio.it>", Posta)
+            Assert.Contains("Subject: Fattura 7", Posta)
+            Assert.Matches("(?i)content-disposition: attachment; filename=""[^""]*FT7\.PDF""\s+JVBERi0", Posta)  ' a PDF file
+        Next
     End Sub
 
     <Fact>
