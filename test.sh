@@ -10,7 +10,7 @@ dotnet build Suite.slnx -v q -nologo 2>&1 | grep -E "error|Warn|Build succeeded|
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 passed=0; failed=0; rc=0
 for name in $(grep -oE 'tests/[^/"]+\.Tests/' Suite.slnx | cut -d/ -f2); do
-  dll="bin/$name/$name.dll"
+  dll=$(ls bin/$name/$name.dll bin/$name/$name.exe 2>/dev/null | head -1)
   out=$(mono "$runner" "$dll" -parallel none -noappdomain 2>&1)
   code=$?
   echo "$out" | grep -vE "^\s*$" | tail -40

@@ -4,7 +4,8 @@
 # - a blank placeholder image under each name the code opens from the folder ("ICO\x" and "ico\x": Mono maps no
 #   paths, so the backslash is part of the file name);
 # - c:\GEstionale.INI (a file of that name in DIR; GESCADENZE reads it from its current folder);
-# - the Mono registry values HKCU\Software\EVTAVAN\Config (DIRSERVER, UTENTE, LOCALDIR) that MyGeconnect reads.
+# - the Mono registry values HKCU\Software\EVTAVAN\Config (DIRSERVER, UTENTE, LOCALDIR) that MyGeconnect reads;
+# - the built programs the suite starts from the folder: GeScadenze.exe and the updater's stand-in GeUpdateSystem.exe.
 # Needs sqlite3 and ImageMagick's convert.
 set -eu
 [ $# -eq 1 ] || { echo "usage: $0 DIR" >&2; exit 2; }
@@ -55,4 +56,10 @@ type="string">ADMIN</value>
 type="string">$xml</value>
 </values>
 EOF
+# the programs the suite starts from the server folder, when they are built (./test.sh first): GeScadenze.exe with its
+# libraries and config (FormSCADENZE's BotGestione) and the updater's stand-in GeUpdateSystem.exe (the panel's ButtUpdate)
+for part in GESCADENZE GeUpdateSystem; do
+    if [ -d "$here/../bin/$part" ]; then cp "$here/../bin/$part"/* "$dir"; fi
+done
+
 echo "server folder $dir ready (user ADMIN, password admin, company 01)"

@@ -62,6 +62,29 @@ Public MustInherit Class PanelForms
         d.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
     End Sub
 
+    ''' <summary>Waits for the process running the program file, kills it and returns the arguments after file.</summary>
+    Protected Shared Function Started(file As String) As String()
+        Dim until = Now.AddSeconds(20)
+        Do
+            For Each d In IO.Directory.GetDirectories("/proc")
+                Dim args = If(IO.File.Exists(d & "/cmdline"), IO.File.ReadAllText(d & "/cmdline").Split(ChrW(0)), {})
+                If Array.IndexOf(args, file) >= 0 Then
+                    Process.GetProcessById(CInt(IO.Path.GetFileName(d))).Kill()
+                    Return args.Skip(Array.IndexOf(args, file) + 1).Where(Function(a) a <> "").ToArray()
+                End If
+            Next
+            Threading.Thread.Sleep(100)
+        Loop While Now < until
+        Return Nothing
+    End Function
+
+    ''' <summary>Copies the built program folder bin/name (beside the test assembly's) into the server folder.</summary>
+    Protected Shared Sub Install(name As String)
+        For Each f In IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(PanelForms).Assembly.Location), "..", name))
+            IO.File.Copy(f, ServerDir & IO.Path.GetFileName(f), True)
+        Next
+    End Sub
+
     Protected Shared Function Grid(g As DataGridView) As String()
         Return g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))).ToArray()
     End Function

@@ -2,7 +2,7 @@ Imports EvtaVan
 Imports Xunit
 
 ' Issue 10: the panel's own jobs (FControlPanel). Form1_Load, which reads the saved position, lies behind the
-' licence check; BCLOSE and ButtUpdate end the process with End, so their tests stop at what runs before End.
+' licence check; BCLOSE and ButtUpdate end the process with End: ButtUpdate is clicked in a process of its own.
 Public Class PanelJobsTest
     Inherits PanelForms
 
@@ -45,6 +45,16 @@ Public Class PanelJobsTest
         Assert.Equal({"100|120", "640|420", "0,5", "2023", "4"}, {o.Location.X & "|" & o.Location.Y, o.Width & "|" & o.Height, o.Opacity.ToString(), o.VANNO.Text, o.Vprogr})
         Dim d = Application.OpenForms.OfType(Of FormVenditeDeposito).Single()
         Assert.Equal({"150|160", "1"}, {d.Location.X & "|" & d.Location.Y, d.Opacity.ToString()})
+    End Sub
+
+    <Fact>
+    Public Sub UpdateStartsTheUpdaterOfTheServerFolderWithTheCompanyAndEndsThePanel()
+        Install("GeUpdateSystem")
+        Using p = Process.Start(New ProcessStartInfo("mono", """" & GetType(PanelJobsTest).Assembly.Location & """ """ & ServerDir & """") With {.UseShellExecute = False})
+            Assert.True(p.WaitForExit(60000))
+            Assert.Equal(0, p.ExitCode)
+        End Using
+        Assert.Equal({"01"}, Started(ServerDir & "GeUpdateSystem.exe"))
     End Sub
 
     <Fact>

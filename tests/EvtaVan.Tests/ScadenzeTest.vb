@@ -39,17 +39,11 @@ Public Class ScadenzeTest
     End Sub
 
     <Fact>
-    Public Sub ManagementButtonStartsTheDeadlinesProgramWithTheCompany()
-        ' A stand-in GeScadenze.exe in the server folder that writes down the arguments it was started with.
-        IO.File.WriteAllText(ServerDir & "GeScadenze.exe", "#!/bin/sh" & vbLf & "echo ""$@"" > """ & ServerDir & "args.txt""" & vbLf)
-        Process.Start("chmod", "+x " & ServerDir & "GeScadenze.exe").WaitForExit()
+    Public Sub ManagementButtonStartsTheDeadlinesProgramOfTheServerFolderWithTheCompany()
+        Install("GESCADENZE")
         Dim f = CType(Open("FormSCADENZE"), FormSCADENZE)
         Raise(f.BotGestione, "Click")
-        Dim until = Now.AddSeconds(10)
-        While Not IO.File.Exists(ServerDir & "args.txt") AndAlso Now < until
-            Threading.Thread.Sleep(100)
-        End While
-        Assert.Equal("01", IO.File.ReadAllText(ServerDir & "args.txt").Trim())
+        Assert.Equal({"01"}, Started(ServerDir & "GeScadenze.exe"))
     End Sub
 
     <Fact>
