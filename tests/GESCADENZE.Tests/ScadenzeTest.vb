@@ -193,25 +193,16 @@ Public Class ScadenzeTest
         Assert.Equal("123456", DirectCast(Application.OpenForms("FScadCantieri"), FScadCantieri).VNrScadenza.Text)
     End Sub
 
-    ' Mono previews only through an installed printer, which this machine lacks; the test plays the preview's print
-    ' controller: BeginPrint, then PrintPage on a bitmap for as long as the page says more follow.
+    ' Stampa previews PrintDocument1 (the print button of Mono's preview dialog prints nothing); printed, the document
+    ' goes to the default printer.
     <Fact>
-    Public Sub PrintingDrawsTheShownDaysAWeekToAPage()
+    Public Sub PrintingPrintsTheShownDaysAWeekToAPage()
         Menu("Button7")
-        Dim pages = 0, e As Printing.PrintPageEventArgs
         With Forms.Fcalendario
             .CAL.CurrentView = ComponentGo.Calendars.CalendarView.WeeklyView
-            Raise(.PrintDocument1, "BeginPrint", New Printing.PrintEventArgs())
+            Assert.Equal({5}, Printed(AddressOf .PrintDocument1.Print)) ' the 35 visible days, a week to a page
             Assert.Equal(.CAL.FirstDateTime.Date.AddDays(35), .CAL.MaxDate)
-            Using b As New Bitmap(850, 1100), g = Graphics.FromImage(b)
-                Do
-                    e = New Printing.PrintPageEventArgs(g, New Rectangle(50, 50, 750, 1000), New Rectangle(0, 0, 850, 1100), Nothing)
-                    Raise(.PrintDocument1, "PrintPage", e)
-                    pages += 1
-                Loop While e.HasMorePages
-            End Using
         End With
-        Assert.Equal(5, pages) ' the 35 visible days, a week to a page
     End Sub
 
     <Fact>

@@ -87,6 +87,14 @@ Public Class FStampaTest
     End Sub
 
     <Fact>
+    Public Sub StampaPrintsTheReportOnTheDefaultPrinter()
+        Dim Pagine As Integer() = Nothing
+        Esegui(Sub() Pagine = Printed(AddressOf F.Bstampa.PerformClick), AddressOf ChiudiAnteprima)
+        Assert.Equal({1}, Pagine)
+        Assert.Equal("PDF", F.ComboPRT.Text)
+    End Sub
+
+    <Fact>
     Public Sub EsportaWritesAPdfWhoseTextHoldsTheRows()
         Esegui(Sub()
                    F.Destinazione.Text = Dir & "Fattura.PDF"

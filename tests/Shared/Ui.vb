@@ -50,6 +50,23 @@ Public Module Ui
         Return item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray()
     End Function
 
+    ''' <summary>
+    ''' Runs act, which prints; returns the page count of each PDF file that the virtual printer (data/make-printer.sh)
+    ''' wrote into ~/PDF meanwhile, once each is complete (it waits up to a minute for them).
+    ''' </summary>
+    Public Function Printed(act As Action) As Integer()
+        Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim files = Function() If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "*.pdf"), {})
+        Dim before = files()
+        act()
+        Dim pdfs As String() = {}, until = Now.AddSeconds(60)
+        Do Until (pdfs.Length > 0 AndAlso pdfs.All(Function(p) p.TrimEnd().EndsWith("%%EOF"))) OrElse Now > until
+            Threading.Thread.Sleep(200)
+            pdfs = files().Except(before).Select(Function(f) Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(f))).ToArray()
+        Loop
+        Return pdfs.Select(Function(p) Text.RegularExpressions.Regex.Matches(p, "/Type\s*/Page\b").Count).ToArray()
+    End Function
+
     ''' <summary>The rows of a query on a SQLite file, each row's values joined by "|"; values bind to $1, $2...</summary>
     Public Function Rows(file As String, sql As String, ParamArray values As Object()) As String()
         Dim r As New List(Of String)
