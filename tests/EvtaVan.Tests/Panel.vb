@@ -35,8 +35,17 @@ Public MustInherit Class Panel
         For i = 0 To slots.Length - 1 Step 2
             k(CInt(slots(i))) = CStr(slots(i + 1))
         Next
+        Return Opened(Sub() ControlPanel.ApriNuovaForm(name, 10, 20, 579, 470, UltimoNumero(User, name), k, "V"))
+    End Function
+
+    ''' <summary>The panel's saved form of an application, as its restore (ApriDOCUMENTI) opens it again.</summary>
+    Protected Function Restore(application As String) As Form
+        Return Opened(Sub() ControlPanel.ApriDOCUMENTI("", application))
+    End Function
+
+    Private Shared Function Opened(open As Action) As Form
         Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        ControlPanel.ApriNuovaForm(name, 10, 20, 579, 470, UltimoNumero(User, name), k, "V")
+        open()
         Return Application.OpenForms.Cast(Of Form).Except(before).Single()
     End Function
 

@@ -79,9 +79,7 @@ Public Class PanelTest
         f.Location = New Point(30, 40)
         Assert.Equal({"30|40|2024|BAR3D"}, Saved("FormVenditeSettimana", "FPOSX, FPOSY, FPARAM1, FPARAM6"))
 
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        ControlPanel.ApriDOCUMENTI("", "FormVenditeSettimana")
-        Dim restored As Object = Application.OpenForms.Cast(Of Form).Except(before).Single()
+        Dim restored As Object = Restore("FormVenditeSettimana")
         Assert.Equal({"2024", "1", "1", "150,00"}, {restored.VANNO.Text, Member(restored, "VCodCli1").Text, Member(restored, "VCodCli2").Text, restored.VORTOTALE.Text})
         Assert.Equal(New Point(30, 40), restored.Location)
     End Sub
