@@ -68,6 +68,7 @@ Friend Class FormMail
         Catch err As SmtpException
             MsgBox(err.Message)
         Finally
+            mailObj.Attachments.Dispose()   ' under Mono, MailMessage.Dispose leaves the attached file open
             mailObj.Dispose()
         End Try
     End Sub

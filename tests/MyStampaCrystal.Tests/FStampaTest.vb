@@ -130,6 +130,7 @@ Public Class FStampaTest
         Server.Start()
         Dim Ricevuti = Threading.Tasks.Task.Run(Function() {Smtp(Server), Smtp(Server)})
         Dim Allegati As New List(Of String)
+        Dim Caselle = 0, Aperto As IOException = Nothing
         Try
             Esegui(Sub()
                        F.Bmail.PerformClick()
@@ -141,6 +142,12 @@ Public Class FStampaTest
                            Allegati.Add(CType(Form, FormMail).txtAllegato.Text)
                            Form.BeginInvoke(New MethodInvoker(AddressOf CType(Form, FormMail).BINVIA.PerformClick))
                        ElseIf TypeOf Form IsNot FormMail Then
+                           Caselle += 1
+                           Try   ' the second box comes after InvioEMail has ended: the attachment it sent is closed
+                               If Caselle = 2 Then File.Open(Dir & "Temp\FT7.PDF", FileMode.Create).Dispose()
+                           Catch ex As IOException
+                               Aperto = ex
+                           End Try
                            Form.Close()   ' the message boxes that report the sending
                        End If
                    End Sub)
@@ -148,6 +155,7 @@ Public Class FStampaTest
         Finally
             Server.Stop()
         End Try
+        Assert.Null(Aperto)
         Assert.Equal({Dir & "Temp\FT7.PDF", Dir & "Temp\FT7.PDF"}, Allegati)
         For Each Posta In Ricevuti.Result
             Assert.Contains("RCPT TO:<cliente@esempio.it>", Posta)
