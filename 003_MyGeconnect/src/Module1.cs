@@ -336,6 +336,10 @@ namespace MyGeconnect
                 // The file path is PATHFILEMDB followed by DATABASE, so PATHFILEMDB needs a
                 // trailing separator, as with ServerDir.
                 mdlGR.StringaConnect = "Provider="+ mdlGR.xPROVIDER + ";Data Source="+ mdlGR.xPATHFILEMDB + mdlGR.xDATABASE +";;Jet OLEDB:Database Password="+ mdlGR.xPASSWORDSQL + ";Persist Security Info=False"; 
+                if ((mdlGR.DBcrx.State & (int)ObjectStateEnum.adStateOpen) != 0)
+                {
+                    mdlGR.DBcrx.Close();
+                }
                 mdlGR.DBcrx.ConnectionString = mdlGR.StringaConnect;
                 mdlGR.DBcrx.ConnectionTimeout = 40;
                 mdlGR.DBcrx.Open();

@@ -8,6 +8,12 @@ Namespace ADODB
         Public Property ConnectionTimeout As Integer = 15
         Friend Db As SqliteConnection
 
+        Public ReadOnly Property State As Integer
+            Get
+                Return If(Db Is Nothing, 0, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
+
         Shared Sub New()
             SQLitePCL.Batteries_V2.Init()
         End Sub

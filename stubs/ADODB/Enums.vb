@@ -12,6 +12,10 @@ Namespace ADODB
         adVarChar = 200
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateOpen = 1
+    End Enum
+
     Public Enum ParameterDirectionEnum
         adParamInput = 1
     End Enum
