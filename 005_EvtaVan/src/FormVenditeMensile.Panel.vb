@@ -2,8 +2,8 @@ Imports System.Drawing.Printing
 Imports System.Windows.Forms.DataVisualization.Charting
 
 ''' <summary>
-''' The panel members and handlers of "Venduto Mese", after its siblings FormFatturatoMensile.4.vb
-''' and FormVenditeDeposito.4.vb (same designer layout), calling this form's own CaricaIstogramma,
+''' The panel members and handlers of "Venduto Mese", after its siblings FormFatturatoMensile.Panel.vb
+''' and FormVenditeDeposito.Panel.vb (same designer layout), calling this form's own CaricaIstogramma,
 ''' CaricaChartNET and SalvaStato.
 ''' </summary>
 Partial Public Class FormVenditeMensile
