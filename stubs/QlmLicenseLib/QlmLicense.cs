@@ -1,5 +1,5 @@
 // Stand-in for the licence library InteractiveStudios.QlmLicenseLib, holding only the members
-// 003_MyGeconnect/src/Module1.cs (mdlGR.ValidateLicense) calls. It stands in for a licence check
+// MyGeconnect/src/Module1.cs (mdlGR.ValidateLicense) calls. It stands in for a licence check
 // and always refuses: whatever key, machine code, setting or date is given, the status is Invalid.
 using System;
 

@@ -1,4 +1,4 @@
-/* Stand-in for the one Windows kernel32.dll function 003_MyGeconnect calls (Module1.cs, mdlGR):
+/* Stand-in for the one Windows kernel32.dll function MyGeconnect calls (Module1.cs, mdlGR):
  * GetVolumeInformationA. Built as libkernel32.so; MyGeconnect.dll.config maps kernel32.dll to it.
  * A drive root such as "C:\" names the volume mounted at "/", the only root here. The serial is
  * that filesystem's id (statvfs f_fsid, folded to 32 bits); a filesystem reporting id 0 gives the

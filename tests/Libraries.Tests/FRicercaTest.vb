@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MyRicerca
 
-' 004's lookup dialog as 006 FScadenze opens it on SCADENZIARIO0F (a number, dates and text columns).
+' MyRicerca's lookup dialog as GESCADENZE's FScadenze opens it on SCADENZIARIO0F (a number, dates and text columns).
 Public Class FRicercaTest
     Private ReadOnly Db As ADODB.Connection = TestDb.Connect("Dati.mdb",
         "INSERT INTO SCADENZIARIO0F (NrScadenza, FdataScadenza, FTipoScadenza, Fdescrizione, Fcliente, Fcantiere, FDATACHIUSURA, MacroGruppo) VALUES " &

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MyRicercaArticoli
 
-' 001's article lookup as 005 FormVenditeClasse opens it: a code box and the articles database.
+' MyRicercaArticoli's article lookup as EvtaVan's FormVenditeClasse opens it: a code box and the articles database.
 Public Class FricercaArticoliTest
     Private ReadOnly Db As ADODB.Connection = TestDb.Connect("Dati.mdb",
         "INSERT INTO [ARTICOLI MAGAZZINO] ([cod articolo], [nome articolo], [cod categoria], CodCat_2, [cod fornitore]) VALUES " &

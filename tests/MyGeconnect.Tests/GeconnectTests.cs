@@ -1,4 +1,4 @@
-// Tests of 003_MyGeconnect: Geconnect.LeggiConfigurazione as EvtaVan's FControlPanel calls it, against a
+// Tests of MyGeconnect: Geconnect.LeggiConfigurazione as EvtaVan's FControlPanel calls it, against a
 // CONFIG.MDB (SQLite file) and HKCU\Software\EVTAVAN\Config values that each test sets and then restores.
 using System;
 using System.IO;
