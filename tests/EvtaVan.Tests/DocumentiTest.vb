@@ -1,7 +1,7 @@
 Imports EvtaVan
 Imports Xunit
 
-' Issue 10: FormDOCUMENTI, FormORDINIC and FormORDINIF, the document and order grids ([Tabella Bolle], TESTORDC0F,
+' FormDOCUMENTI, FormORDINIC and FormORDINIF, the document and order grids ([Tabella Bolle], TESTORDC0F,
 ' TESTORDF0F) with their range searches and lookups.
 Public Class DocumentiTest
     Inherits PanelForms

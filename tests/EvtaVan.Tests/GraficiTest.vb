@@ -1,7 +1,7 @@
 Imports EvtaVan
 Imports Xunit
 
-' Issue 10: FormChartOrdini (customer orders per month, RIGORDC0F) and FormChartVendite (STATV00F per article).
+' FormChartOrdini (customer orders per month, RIGORDC0F) and FormChartVendite (STATV00F per article).
 Public Class GraficiTest
     Inherits PanelForms
 

@@ -1,7 +1,7 @@
 Imports EvtaVan
 Imports Xunit
 
-' Issue 10: FormVendutoDaIncassare and FormAcquistatoDaPagare, invoiced / collected / outstanding per month of a
+' FormVendutoDaIncassare and FormAcquistatoDaPagare, invoiced / collected / outstanding per month of a
 ' year from SCADENZE0F (customers 'C', suppliers 'F').
 Public Class IncassiTest
     Inherits PanelForms

@@ -1,7 +1,7 @@
 Imports EvtaVan
 Imports Xunit
 
-' Issue 10: the panel's own jobs (FControlPanel). Form1_Load, which reads the saved position, lies behind the
+' The panel's own jobs (FControlPanel). Form1_Load, which reads the saved position, lies behind the
 ' licence check; BCLOSE and ButtUpdate end the process with End: ButtUpdate is clicked in a process of its own.
 Public Class PanelJobsTest
     Inherits PanelForms

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms.DataVisualization.Charting
 Imports Xunit
 
-' Issues 6, 7 and 8: the control panel opens its analysis forms behind the licence check, and the monthly and
+' The control panel opens its analysis forms behind the licence check, and the monthly and
 ' weekly sales analyses run on movements the test made.
 Public Class PanelTest
     Inherits Panel

@@ -1,7 +1,7 @@
 Imports EvtaVan
 Imports Xunit
 
-' Issue 10: FormSCADENZE, the open deadlines of SCADENZIARIO0F (EvtaVan.MDB) with the days to their due date, and
+' FormSCADENZE, the open deadlines of SCADENZIARIO0F (EvtaVan.MDB) with the days to their due date, and
 ' its button that starts the deadlines program of the server folder.
 Public Class ScadenzeTest
     Inherits PanelForms

@@ -1,7 +1,7 @@
 Imports EvtaVan
 Imports Xunit
 
-' Issue 10: FTABELLE, opened by the panel's ButtTabelle: the TIPO MOVIMENTO table of EvtaVan.MDB (list, read,
+' FTABELLE, opened by the panel's ButtTabelle: the TIPO MOVIMENTO table of EvtaVan.MDB (list, read,
 ' new, save, delete) and its causali lookup on the company database.
 Public Class TabelleTest
     Inherits PanelForms

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Xunit
 Imports GESCADENZE
 
-' Issue 12: the deadline jobs, opened from FMENU behind the licence check (module state as FMENU_Load sets it).
+' The deadline jobs, opened from FMENU behind the licence check (module state as FMENU_Load sets it).
 Public Class ScadenzeTest
     Inherits Server
 

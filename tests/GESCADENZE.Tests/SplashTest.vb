@@ -1,7 +1,7 @@
 Imports Xunit
 Imports GESCADENZE
 
-' Issue 11: the login splash (frmSplash, the main form), run from a server folder holding c:\GEstionale.INI up to
+' The login splash (frmSplash, the main form), run from a server folder holding c:\GEstionale.INI up to
 ' the point where it would show FMENU (whose Load ends the process at the licence check).
 Public Class SplashTest
     Inherits Server
