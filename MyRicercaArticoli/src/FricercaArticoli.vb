@@ -134,6 +134,8 @@ Public Class FricercaArticoli
             CaricaLVTestaRIC(ListView1, L4, C4, A4)
             CaricaLVTestaRIC(ListView1, L5, C5, A5)
             CaricaLVTestaRIC(ListView1, L6, C6, A6)
+            CaricaLVTestaRIC(ListView1, L7, C7, A7)
+            CaricaLVTestaRIC(ListView1, L8, C8, A8)
 
             .ListView1.BorderStyle = BorderStyle.FixedSingle
             .ListView1.View = View.Details

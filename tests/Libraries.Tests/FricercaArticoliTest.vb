@@ -26,7 +26,7 @@ Public Class FricercaArticoliTest
         Dim f = Ricerca()
         Dialog.Run(f, Sub()
                           Cerca(f.VricArt, "ab")
-                          Assert.Equal({"Articolo", "Descrizione", "Cod Categoria ", "Descrizione", "Cod Macro", "Descrizione"}, Headers(f.ListView1))
+                          Assert.Equal({"Articolo", "Descrizione", "Cod Categoria ", "Descrizione", "Cod Macro", "Descrizione", "Cod Fornitore ", "Descrizione "}, Headers(f.ListView1))
                           Assert.Equal({"AB1", "AB2"}, Texts(f.ListView1))
                           Assert.Equal({"AB1", "Vite M6", "MINU", "Minuteria", "FERR", "Ferramenta", "F1", "Rossi srl"}, Cells(f.ListView1.Items(0)))
                       End Sub)
