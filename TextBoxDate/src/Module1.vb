@@ -63,6 +63,7 @@ usciX:
                 Xdata.BackColor = Color.LightCoral
                 Return "__/__/____"
             Else
+                Xdata.ResetBackColor()
                 Return retX
             End If
         End If
