@@ -30,7 +30,13 @@ Public Class TextBoxDate
             TEXTBOX.Text = value
             ' Reformatting is skipped only when the text equals the empty mask, in raw or "_"
             ' form.
-            If TEXTBOX.Text <> tmpMask AndAlso TEXTBOX.Text <> tmpMask.Replace("#", "_") Then TEXTBOX.Text = FormDataNew(TEXTBOX)
+            If TEXTBOX.Text <> tmpMask AndAlso TEXTBOX.Text <> tmpMask.Replace("#", "_") Then
+                TEXTBOX.Text = FormDataNew(TEXTBOX)
+                ' The "00.00.00" no-date marker is kept as shown; SetText would rewrite it into the mask.
+                If TEXTBOX.Text <> "00.00.00" Then SetText(TEXTBOX.Text)
+            Else
+                SetText("")
+            End If
         End Set
     End Property
 
@@ -117,6 +123,10 @@ Public Class TextBoxDate
 
                 TEXTBOX.Text = ""
                 For i = p To aMask.Length - 1
+                    Select Case aMskMask.GetValue(i)
+                        Case ".", "-", "\", "/", ","
+                            Continue For
+                    End Select
                     ' A separator slot is stepped over, so literals stay fixed while later
                     ' characters move one slot left.
                     Select Case aMskMask.GetValue(i + 1)
@@ -224,6 +234,7 @@ Public Class TextBoxDate
     Private Sub DateTimePicker2_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker2.CloseUp
 
         Me.TEXTBOX.Text = sender.Value.Date
+        SetText(Me.TEXTBOX.Text)
     End Sub
 
     Private Sub DateTimePicker2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
