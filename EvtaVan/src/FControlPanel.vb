@@ -154,6 +154,7 @@ Public Class FControlPanel
             rs.Close()
             Exit Sub
         End If
+        rs.Close()
         SQL = "INSERT INTO TABELLE0F (Ttipo,Tkey,Tdescrizione,Tcampo1,Tcampo2,Tcampo3,Tcampo4,Tcampo5,Tcampo6,Tcampo7,Tcampo8,Tcampo9,Tcampo10)"
         SQL = SQL & " VALUES ('TIPO MOVIMENTO','1','VENDITE C/DDT','S','S','S','S','S',' ',' ',' ',' ',' ')"
         DbExec(SQL)
@@ -666,42 +667,42 @@ Public Class FControlPanel
 
 
                 Dim nuovaform12 As New FormVenditeClasse
-                FormVenditeClasse.VTIPOAPPLICAZIONE.Text = TipoApplicazione
-                FormVenditeClasse.vconnection = db1
-                FormVenditeClasse.VConnection2 = DB2
-                FormVenditeClasse.VTipoConnessione = TipoConnessione
-                FormVenditeClasse.Show()
-                FormVenditeClasse.Text = "Analisi Venduto per Categoria"
-                FormVenditeClasse.Location = New Point(Pxposx, pxposy)
-                FormVenditeClasse.Size = New System.Drawing.Size(pxsizex, pxsizey)
-                FormVenditeClasse.VSalvaWidth = pxsizex
-                FormVenditeClasse.VSalvaHeight = pxsizey
-                FormVenditeClasse.Vprogr = pxprogressivo
+                nuovaform12.VTIPOAPPLICAZIONE.Text = TipoApplicazione
+                nuovaform12.vconnection = db1
+                nuovaform12.VConnection2 = DB2
+                nuovaform12.VTipoConnessione = TipoConnessione
+                nuovaform12.Show()
+                nuovaform12.Text = "Analisi Venduto per Categoria"
+                nuovaform12.Location = New Point(Pxposx, pxposy)
+                nuovaform12.Size = New System.Drawing.Size(pxsizex, pxsizey)
+                nuovaform12.VSalvaWidth = pxsizex
+                nuovaform12.VSalvaHeight = pxsizey
+                nuovaform12.Vprogr = pxprogressivo
 
-                FormVenditeClasse.VANNO.Text = Kparam(1)
-                FormVenditeClasse.CodParte1.Text = Kparam(2)
-                FormVenditeClasse.Codparte2.Text = Kparam(3)
-                FormVenditeClasse.VCodCli1.Text = Kparam(4)
-                FormVenditeClasse.VANNO2.Text = Kparam(7)
-                FormVenditeClasse.VANNO3.Text = Kparam(8)
-                FormVenditeClasse.Vclasse1.Text = Kparam(9)
-                FormVenditeClasse.Vclasse2.Text = Kparam(10)
-                FormVenditeClasse.Vclasse3.Text = Kparam(11)
-                FormVenditeClasse.Vmarca.Text = Kparam(12)
-                FormVenditeClasse.Vstagione.Text = Kparam(13)
-                FormVenditeClasse.Vdata1.Text = Kparam(14)
-                FormVenditeClasse.Vdata2.Text = Kparam(15)
-                FormVenditeClasse.VvaloreInferiore.Text = Kparam(16)
+                nuovaform12.VANNO.Text = Kparam(1)
+                nuovaform12.CodParte1.Text = Kparam(2)
+                nuovaform12.Codparte2.Text = Kparam(3)
+                nuovaform12.VCodCli1.Text = Kparam(4)
+                nuovaform12.VANNO2.Text = Kparam(7)
+                nuovaform12.VANNO3.Text = Kparam(8)
+                nuovaform12.Vclasse1.Text = Kparam(9)
+                nuovaform12.Vclasse2.Text = Kparam(10)
+                nuovaform12.Vclasse3.Text = Kparam(11)
+                nuovaform12.Vmarca.Text = Kparam(12)
+                nuovaform12.Vstagione.Text = Kparam(13)
+                nuovaform12.Vdata1.Text = Kparam(14)
+                nuovaform12.Vdata2.Text = Kparam(15)
+                nuovaform12.VvaloreInferiore.Text = Kparam(16)
 
 
-                FormVenditeClasse.Compilasql(Kparam(6))
+                nuovaform12.Compilasql(Kparam(6))
 
                 If pxSTATO = "T" Then
-                    FormVenditeClasse.Opacity = 0.5
-                    FormVenditeClasse.VTrasparente = True
+                    nuovaform12.Opacity = 0.5
+                    nuovaform12.VTrasparente = True
                 Else
-                    FormVenditeClasse.Opacity = 1
-                    FormVenditeClasse.VTrasparente = False
+                    nuovaform12.Opacity = 1
+                    nuovaform12.VTrasparente = False
                 End If
 
             Case "FormVendutoDaIncassare"
