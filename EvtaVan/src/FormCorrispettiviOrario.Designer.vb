@@ -940,7 +940,7 @@ Partial Class FormCorrispettiviOrario
         Series1.BorderColor = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(26, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(105, Byte), Integer))
         Series1.ChartArea = "Default"
         Series1.Color = System.Drawing.Color.FromArgb(CType(CType(220, Byte), Integer), CType(CType(65, Byte), Integer), CType(CType(140, Byte), Integer), CType(CType(240, Byte), Integer))
-        Series1.Legend = "Legend2"
+        Series1.Legend = "Default"
         Series1.Name = "Series1"
         Series1.Points.Add(DataPoint1)
         Series1.Points.Add(DataPoint2)
