@@ -51,6 +51,7 @@ Public Class FormDOCUMENTI
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
         DataGridView1.Rows.Clear()
         Xk = -1
+        Try
         RecordPrimario.Open(StringaSql, DBR, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If (RecordPrimario.EOF And RecordPrimario.BOF) Then
             GoTo NoDati
@@ -73,7 +74,9 @@ Dati:
         RecordPrimario.MoveNext()
 NoDati:
         If Not RecordPrimario.EOF Then GoTo Dati
-        RecordPrimario.Close()
+        Finally
+            If RecordPrimario.State <> ADODB.ObjectStateEnum.adStateClosed Then RecordPrimario.Close()
+        End Try
     End Sub
     Public Sub ConfiguraDataGridView()
 
@@ -123,6 +126,7 @@ NoDati:
         MyRicerca.Vparametri = "Tipo Documento,S,Descrizione,S, ,S, ,S, ,S, ,S, ,S,150,300,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -135,6 +139,7 @@ NoDati:
         MyRicerca.Vparametri = "Tipo Documento,S,Descrizione,S, ,S, ,S, ,S, ,S, ,S,150,300,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
@@ -149,6 +154,7 @@ NoDati:
         MyRicerca.Vparametri = "Codice Cliente S,S,Ragione Sociale,S,Ragione Sociale 2,S, ,S, ,S, ,A, ,S,150,400,400,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
@@ -161,6 +167,7 @@ NoDati:
         MyRicerca.Vparametri = "Codice Cliente S,S,Ragione Sociale,S,Ragione Sociale 2,S, ,S, ,S, ,A, ,S,150,400,400,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub xDataInizio_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xDataInizio.ValueChanged
@@ -314,6 +321,10 @@ NoDati:
         ' "00.00.00" counts as no date, so CDate is never called on it.
         If Trim(VDTADOC1.Text) <> "" And VDTADOC1.Text <> "00.00.00" Then
             Dtadoc1 = CDate(VDTADOC1.Text)
+        Else
+            Dtadoc1 = CDate("30/12/1899")
+        End If
+        If Trim(VDTADOC2.Text) <> "" And VDTADOC2.Text <> "00.00.00" Then
             Dtadoc2 = CDate(VDTADOC2.Text)
         End If
 

@@ -76,6 +76,12 @@ Namespace ADODB
             Rows.Clear()
         End Sub
 
+        Public ReadOnly Property State As Integer
+            Get
+                Return If(IsOpen, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+            End Get
+        End Property
+
         Public ReadOnly Property EOF As Boolean
             Get
                 Return Pos >= Rows.Count
