@@ -36,7 +36,7 @@ Partial Public Class FormFatturatoMensile
         ' loops months 3 to 6. With no start date the whole year, 1 to 12, is read.
         If Vdata1.Text <> "__/__" And Vdata1.Text <> "" And Vdata1.Text.Trim <> "/" Then
             mese2 = Mid(Vdata1.Text, 4, 2)
-            mese1 = Mid(Vdata2.Text, 4, 2)
+            If Vdata2.Text <> "__/__" And Vdata2.Text <> "" And Vdata2.Text.Trim <> "/" Then mese1 = Mid(Vdata2.Text, 4, 2) Else mese1 = 12
         Else
             mese2 = 1
             mese1 = 12
@@ -169,9 +169,10 @@ Partial Public Class FormFatturatoMensile
 
             'Si aggiungono i campi del codice parte
             If CodParte1.Text.Trim <> "" Then
-                ' Inclusive part code range, added only when the lower bound is filled.
+                ' Inclusive part code range, added only when the lower bound is filled; the upper
+                ' bound is added only when it is filled too.
                 STR0 += " and (TabellaMovMag.Codart >= '" & Replace(CodParte1.Text, "'", "''") & "' ) "
-                STR0 += " And (TabellaMovMag.Codart <= '" & Replace(Codparte2.Text, "'", "''") & "' ) "
+                If Codparte2.Text.Trim <> "" Then STR0 += " And (TabellaMovMag.Codart <= '" & Replace(Codparte2.Text, "'", "''") & "' ) "
             End If
 
             'Si aggiungono i campi delle classi
