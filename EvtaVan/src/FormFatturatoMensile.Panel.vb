@@ -147,8 +147,10 @@ Partial Public Class FormFatturatoMensile
 
         If BoxRicerca.Visible = True Then
             XSize = New System.Drawing.Size(SalvaWidth, SalvaHeight)
+            Me.Size = XSize
             Me.BoxRicerca.Visible = False
             Me.BNuovaRicerca.Visible = False
+            Exit Sub
         Else
             ' Saved only when the panel was closed, so opening it a second time keeps the earlier
             ' size.
@@ -659,7 +661,7 @@ Partial Public Class FormFatturatoMensile
         VSTRINGASQL = "SELECT [X TABELLA SETTORE].settore, [X TABELLA SETTORE].SettoreDe "
         VSTRINGASQL = VSTRINGASQL & " FROM [X TABELLA SETTORE] "
         If Trim(Me.VdesStagione.Text.Trim) <> "" Then
-            VSTRINGASQL = VSTRINGASQL & " WHERE (([X TABELLA SETTORE].settore) Like '" & Me.VdesStagione.Text.Replace("'", "''") & "%') "
+            VSTRINGASQL = VSTRINGASQL & " WHERE (([X TABELLA SETTORE].SettoreDe) Like '" & Me.VdesStagione.Text.Replace("'", "''") & "%') "
         End If
         VSTRINGASQL = VSTRINGASQL & " Order by SettoreDe"
 
