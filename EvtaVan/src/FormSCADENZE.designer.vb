@@ -177,7 +177,7 @@ Partial Class FormSCADENZE
         '
         'XdataFine
         '
-        Me.XdataFine.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFine.CustomFormat = "dd/MM/yyyy"
         Me.XdataFine.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFine.Location = New System.Drawing.Point(624, 55)
         Me.XdataFine.Name = "XdataFine"
@@ -186,7 +186,7 @@ Partial Class FormSCADENZE
         '
         'xDataInizio
         '
-        Me.xDataInizio.CustomFormat = "dd/MM/AAAA"
+        Me.xDataInizio.CustomFormat = "dd/MM/yyyy"
         Me.xDataInizio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.xDataInizio.Location = New System.Drawing.Point(224, 55)
         Me.xDataInizio.Name = "xDataInizio"
