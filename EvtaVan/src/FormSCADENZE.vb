@@ -283,8 +283,13 @@ Public Class FormSCADENZE
         If Trim(VDTADOC1.Text) <> "" And (VDTADOC1.Text <> "00.00.00") Then
 
             Vdata1 = CDate(VDTADOC1.Text)
-            Vdata2 = CDate(VDTADOC2.Text)
 
+        Else
+            Vdata1 = CDate("30/12/1899")
+        End If
+
+        If (VDTADOC2.Text <> "" And (VDTADOC2.Text <> "00.00.00")) Then
+            Vdata2 = CDate(VDTADOC2.Text)
         End If
 
         stringa = "Select SCADENZIARIO0F.* From SCADENZIARIO0F Where NrScadenza <> 0"
