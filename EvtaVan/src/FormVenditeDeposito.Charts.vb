@@ -48,7 +48,11 @@ Partial Public Class FormVenditeDeposito
             ' Vdata1 and Vdata2 are read as "dd/mm". Characters 4-5 give the month and characters
             ' 1-2 give the day. For example, "15/03" gives month 3, day 15.
             mese1 = CInt(Mid(Vdata1.Text, 4, 2))
-            mese2 = CInt(Mid(Vdata2.Text, 4, 2))
+            If Vdata2.Text <> "__/__" And Vdata2.Text <> "" And Vdata2.Text.Trim <> "/" Then
+                mese2 = CInt(Mid(Vdata2.Text, 4, 2))
+            Else
+                mese2 = 12
+            End If
 
         Else
             mese1 = 1
