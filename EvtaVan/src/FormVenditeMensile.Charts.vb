@@ -69,7 +69,7 @@ Partial Public Class FormVenditeMensile
             ' Vdata1 and Vdata2 are read as "dd/mm". Characters 4-5 are the month and 1-2 are the
             ' day, so "15/03" gives month 3, day 15.
             NumDaData = CInt(Mid(Vdata1.Text, 4, 2))
-            NumAData = CInt(Mid(Vdata2.Text, 4, 2))
+            NumAData = If(Vdata2.Text <> "__/__" AndAlso Vdata2.Text <> "" AndAlso Vdata2.Text.Trim <> "/", CInt(Mid(Vdata2.Text, 4, 2)), 12)
         Else
             NumDaData = 1
             NumAData = 12
@@ -188,7 +188,7 @@ Partial Public Class FormVenditeMensile
             If CodParte1.Text.Trim <> "" Then
                 ' Doubling single quotes keeps the typed text inside the SQL string literal.
                 testolAVORO = testolAVORO & " and (TabellaMovMag.Codart >= '" & CodParte1.Text.Replace("'", "''") & "' ) "
-                testolAVORO = testolAVORO & " And (TabellaMovMag.Codart <= '" & Codparte2.Text.Replace("'", "''") & "' ) "
+                If Codparte2.Text.Trim <> "" Then testolAVORO = testolAVORO & " And (TabellaMovMag.Codart <= '" & Codparte2.Text.Replace("'", "''") & "' ) "
             End If
             If Vclasse1.Text.Trim <> "" Then
                 testolAVORO = testolAVORO & " and ([ARTICOLI MAGAZZINO].CodCat_1 = '" & Vclasse1.Text.Replace("'", "''") & "' ) "
