@@ -1535,7 +1535,7 @@ Partial Class FormVenditeSettimana
         Series2.BorderColor = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(26, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(105, Byte), Integer))
         Series2.ChartArea = "Default"
         Series2.Color = System.Drawing.Color.FromArgb(CType(CType(220, Byte), Integer), CType(CType(65, Byte), Integer), CType(CType(140, Byte), Integer), CType(CType(240, Byte), Integer))
-        Series2.Legend = "Legend2"
+        Series2.Legend = "Default"
         Series2.Name = "Series1"
         Series2.Points.Add(DataPoint1)
         Series2.Points.Add(DataPoint2)
