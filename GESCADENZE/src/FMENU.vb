@@ -116,10 +116,10 @@ Public Class FMENU
                 Arigalist = .ListView1.Items.Add(T1.Fields("FdataScadenza").Value)
         Arigalist.SubItems.Add(GGRest)
         Arigalist.SubItems.Add(T1.Fields("FTipoScadenza").Value)
-        Arigalist.SubItems.Add(T1.Fields("Fdescrizione").Value)
-        Arigalist.SubItems.Add(T1.Fields("Fcliente").Value)
+        Arigalist.SubItems.Add(Convert.ToString(T1.Fields("Fdescrizione").Value))
+        Arigalist.SubItems.Add(Convert.ToString(T1.Fields("Fcliente").Value))
         Arigalist.SubItems.Add(T1.Fields("NrScadenza").Value)
-        Arigalist.SubItems.Add(T1.Fields("MacroGruppo").Value)
+        Arigalist.SubItems.Add(Convert.ToString(T1.Fields("MacroGruppo").Value))
 
         carattere = codice
         ' The bands are: below 0, 0, 1 to 5, 6 to 10, and above 10. They do not overlap and match
