@@ -112,6 +112,7 @@ Module Module1
             Next
         End If
         T1.Open(Xsql, DB1, 1, 3)
+        Try
         If Not T1.EOF Or Not T1.BOF Then
             T1.MoveFirst()
         End If
@@ -131,7 +132,10 @@ Module Module1
                 MuoveTABELLE0FVF()
         End Select
         T1.Update()
-        T1.Close()
+        Finally
+            If T1.EditMode <> ADODB.EditModeEnum.adEditNone Then T1.CancelUpdate()
+            T1.Close()
+        End Try
     End Sub
 
 
@@ -383,9 +387,9 @@ L0:
     End Sub
 
     Sub WaitSecs(ByRef secs As Integer)
-        Dim StartTime As Single
-        StartTime = Microsoft.VisualBasic.DateAndTime.Timer
-        Do While Microsoft.VisualBasic.DateAndTime.Timer < StartTime + secs + 1
+        Dim StartTime As Date
+        StartTime = DateTime.Now
+        Do While DateTime.Now < StartTime.AddSeconds(secs)
             System.Windows.Forms.Application.DoEvents()
         Loop
     End Sub
@@ -479,6 +483,7 @@ L0:
                 FormData = CheckData
             End If
 
+            Pmsg = ""
             If FormData <> "00.00.00" Then
                 CTRDATCON(FormData)
             End If

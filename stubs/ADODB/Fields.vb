@@ -44,6 +44,7 @@ Namespace ADODB
                 Return Rs.Current()(N)
             End Get
             Set(v As Object)
+                If Rs.Changed.Count = 0 Then Rs.Original = CType(Rs.Current().Clone(), Object())
                 Rs.Current()(N) = v
                 Rs.Changed.Add(N)
             End Set

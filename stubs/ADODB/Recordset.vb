@@ -18,6 +18,7 @@ Namespace ADODB
         Private IsOpen As Boolean
         Private Adding As Boolean
         Friend Changed As New HashSet(Of Integer)
+        Friend Original As Object()
 
         Public Sub Open(Source As Object, Optional ActiveConnection As Object = Nothing, Optional CursorType As CursorTypeEnum = -1, Optional LockType As LockTypeEnum = -1, Optional Options As Integer = -1)
             If IsOpen Then Throw New InvalidOperationException("Operation is not allowed when the object is open.")
@@ -142,6 +143,25 @@ Namespace ADODB
             RowIds.Add(0)
             Pos = Rows.Count - 1
             Adding = True
+            Changed.Clear()
+        End Sub
+
+        ' adEditAdd after AddNew, adEditInProgress once a field of the current row is assigned.
+        Public ReadOnly Property EditMode As EditModeEnum
+            Get
+                Return If(Adding, EditModeEnum.adEditAdd, If(Changed.Count > 0, EditModeEnum.adEditInProgress, EditModeEnum.adEditNone))
+            End Get
+        End Property
+
+        ' Drops the row that AddNew added, or puts back the values assigned since the last Update.
+        Public Sub CancelUpdate()
+            If Adding Then
+                Rows.RemoveAt(Pos) : RowIds.RemoveAt(Pos)
+                Pos = Rows.Count
+            ElseIf Changed.Count > 0 Then
+                Rows(Pos) = Original
+            End If
+            Adding = False
             Changed.Clear()
         End Sub
 
