@@ -13,10 +13,14 @@ Friend Class frmSplash
         Dim TipoDB As String = "", PdsnDB As String = "", Utente As String = "", PassW As String = ""
         Dim Server As String = "", Provider As String = "", Porta As String = "", MDashboardDB As String = ""
 
+        If Timer1.Enabled Then Exit Sub
         InitUser = Vutente.Text : InitPassw = Vpassw.Text
 
         LocalDatabase = ServerDir & "EvtaVan.MDB"
         StringaConnect = "PROVIDER=Microsoft.Jet.OLEDB.4.0;Data Source=" & LocalDatabase & ";;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+        If T1.State <> 0 Then T1.Close()
+        If DB1.State <> 0 Then DB1.Close()
+        If DB2.State <> 0 Then DB2.Close()
         DB2.ConnectionString = StringaConnect : DB2.ConnectionTimeout = 40 : DB2.Open()
 
         Vsocieta.Text = Strings.Left(VsocietaCombo.Text, 2)
