@@ -41,12 +41,15 @@ Public Class FStampa
     Private Sub Banteprima_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Banteprima.Click
 
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
+        Dim NumFormulaAnteprima As Integer = pNumFormula
         Stampa(pNomeReport, pStringaSql, "VIDEO", pKformulas, pNformulas, pNumFormula)
         Windows.Forms.Cursor.Current = Cursors.Arrow
         ' Archiving runs only after a preview, with the box checked and a non-blank document code.
         ' Print and export never archive.
         If ChSIARCHIVIA.Checked = True And pCodiceDocumento.Trim <> "" Then
+            pNumFormula = NumFormulaAnteprima
             ArchiviaDocumento()
+            pNumFormula = 0
         End If
 
     End Sub
@@ -80,6 +83,13 @@ Public Class FStampa
                 estensione = ".HTML"
         End Select
 
+        ' A query returning no rows produces no export, so nothing is archived.
+        If pStringaSql.Trim <> "" Then
+            T.Open(pStringaSql, DBcrx, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            Dim SenzaRighe As Boolean = T.EOF Or T.BOF
+            T.Close()
+            If SenzaRighe Then Exit Sub
+        End If
         ' The header row in ARCDOC0F is written or updated before the export and the detail row.
         ' Only Kcampo(0..1) are used because the key count passed is 1.
         Kcampo(0) = "FTIPODOC"
@@ -139,7 +149,7 @@ Public Class FStampa
         Kcampo(2) = "FDOCUMENTO"
         ' The detail lookup key is code plus extension. Archiving the same code in the same format
         ' updates the existing ARCDOC1F row, while a different format adds another row.
-        Kvalore(2) = "'" & Replace(VKeyDocumento.Text.Trim & estensione, "'", "''") & "'"
+        Kvalore(2) = "'" & Replace(Destinazione.Text, "'", "''") & "'"
 
 
         SQLScrivi("ARCDOC1F", Kcampo, Kvalore, 2)
@@ -185,6 +195,7 @@ Public Class FStampa
                 Dim report As New ReportDocument()
                 Dim file1 As String
                 file1 = REPORTFILESTAMPA
+                Try
                 ' An empty sql means the report runs on its own stored data source. A query
                 ' returning no rows exits without printing, and T is closed first.
                 If sql.Trim <> "" Then
@@ -231,6 +242,11 @@ Public Class FStampa
                 If sql.Trim <> "" Then
                     T.Close()
                 End If
+                Finally
+                    If sql.Trim <> "" AndAlso T.State <> ADODB.ObjectStateEnum.adStateClosed Then T.Close()
+                    report.Close()
+                    report.Dispose()
+                End Try
                 pNumFormula = 0
                 Array.Clear(xKformulas, 0, xKformulas.Length)
 
@@ -240,6 +256,7 @@ Public Class FStampa
                 Dim report As New ReportDocument()
                 Dim file1 As String
                 file1 = REPORTFILESTAMPA
+                Try
                 If sql.Trim <> "" Then
                     T.Open(sql, DBcrx, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If T.EOF Or T.BOF Then
@@ -308,6 +325,11 @@ Public Class FStampa
                 If sql.Trim <> "" Then
                     T.Close()
                 End If
+                Finally
+                    If sql.Trim <> "" AndAlso T.State <> ADODB.ObjectStateEnum.adStateClosed Then T.Close()
+                    report.Close()
+                    report.Dispose()
+                End Try
                 pNumFormula = 0
                 Array.Clear(xKformulas, 0, xKformulas.Length)
                 ' Lets pending messages run before the exported file is opened with its associated

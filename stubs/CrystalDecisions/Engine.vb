@@ -117,6 +117,17 @@ Namespace CrystalReports.Engine
                     File.WriteAllLines(NomeDisco, Linee)
             End Select
         End Sub
+
+        ''' <summary>Unloads the report: its file name, formulas and rows are dropped.</summary>
+        Public Sub Close()
+            NomeFile = Nothing
+            DataDefinition.FormulaFields.Clear()
+            Righe.Clear()
+        End Sub
+
+        Public Sub Dispose()
+            Close()
+        End Sub
     End Class
 
     Public Class DataDefinition
