@@ -26,6 +26,7 @@ Public Class ExtractPDF
 
         sBuilder = New StringBuilder
 
+        Try
         For page As Long = 1 To pdfReader.NumberOfPages
 
             Dim dict As PdfDictionary = pdfReader.GetPageN(page)
@@ -33,10 +34,12 @@ Public Class ExtractPDF
             Dim pdfName As PdfName = PdfName.CONTENTS
 
             Try
-                obj = dict.Get(pdfName)
+                obj = PdfReader.GetPdfObject(dict.Get(pdfName))
             Catch ex As Exception
                 Return ex.Message
             End Try
+
+            If obj Is Nothing Then Continue For
 
             Dim contentList As ArrayList = New ArrayList
 
@@ -87,6 +90,10 @@ Public Class ExtractPDF
         Next
 
         Return sBuilder.ToString
+
+        Finally
+            pdfReader.Close()
+        End Try
 
     End Function
 
