@@ -146,7 +146,7 @@ Partial Class FormORDINIF
         '
         'XdataFatturaFine
         '
-        Me.XdataFatturaFine.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFatturaFine.CustomFormat = "dd/MM/yyyy"
         Me.XdataFatturaFine.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFatturaFine.Location = New System.Drawing.Point(624, 120)
         Me.XdataFatturaFine.Name = "XdataFatturaFine"
@@ -391,7 +391,7 @@ Partial Class FormORDINIF
         '
         'XdataFatturaInizio
         '
-        Me.XdataFatturaInizio.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFatturaInizio.CustomFormat = "dd/MM/yyyy"
         Me.XdataFatturaInizio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFatturaInizio.Location = New System.Drawing.Point(224, 120)
         Me.XdataFatturaInizio.Name = "XdataFatturaInizio"
@@ -400,7 +400,7 @@ Partial Class FormORDINIF
         '
         'XdataFine
         '
-        Me.XdataFine.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFine.CustomFormat = "dd/MM/yyyy"
         Me.XdataFine.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFine.Location = New System.Drawing.Point(624, 55)
         Me.XdataFine.Name = "XdataFine"
@@ -409,7 +409,7 @@ Partial Class FormORDINIF
         '
         'xDataInizio
         '
-        Me.xDataInizio.CustomFormat = "dd/MM/AAAA"
+        Me.xDataInizio.CustomFormat = "dd/MM/yyyy"
         Me.xDataInizio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.xDataInizio.Location = New System.Drawing.Point(224, 55)
         Me.xDataInizio.Name = "xDataInizio"

@@ -172,7 +172,7 @@ Partial Class FormChartOrdini
         '
         'XdataFatturaFine
         '
-        Me.XdataFatturaFine.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFatturaFine.CustomFormat = "dd/MM/yyyy"
         Me.XdataFatturaFine.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFatturaFine.Location = New System.Drawing.Point(624, 152)
         Me.XdataFatturaFine.Name = "XdataFatturaFine"
@@ -416,7 +416,7 @@ Partial Class FormChartOrdini
         '
         'XdataFatturaInizio
         '
-        Me.XdataFatturaInizio.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFatturaInizio.CustomFormat = "dd/MM/yyyy"
         Me.XdataFatturaInizio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFatturaInizio.Location = New System.Drawing.Point(224, 152)
         Me.XdataFatturaInizio.Name = "XdataFatturaInizio"

@@ -262,11 +262,11 @@ Public Class FormCorrispettiviOrario
                 Msql = Msql & " and ([ARTICOLI MAGAZZINO].[cod fornitore] >= '" & SqlTesto(Me.VCodCli1.Text) & "' ) "
             End If
 
-            ' Once a start article is given, the end article is always applied as the upper bound,
-            ' so both boxes need a value.
+            ' Once a start article is given, the end article is applied as the upper bound when it
+            ' is filled.
             If Me.CodParte1.Text.Trim <> "" Then
                 Msql = Msql & " and (TabellaMovMag.Codart >= '" & SqlTesto(Me.CodParte1.Text) & "' ) "
-                Msql = Msql & " And (TabellaMovMag.Codart <= '" & SqlTesto(Me.Codparte2.Text) & "' ) "
+                If Me.Codparte2.Text.Trim <> "" Then Msql = Msql & " And (TabellaMovMag.Codart <= '" & SqlTesto(Me.Codparte2.Text) & "' ) "
             End If
 
             If Me.Vclasse1.Text.Trim <> "" Then
@@ -1056,7 +1056,7 @@ Public Class FormCorrispettiviOrario
         Msql = "SELECT [X TABELLA SETTORE].settore, [X TABELLA SETTORE].SettoreDe "
         Msql = Msql & " FROM [X TABELLA SETTORE] "
         If Trim(VdesStagione.Text.Trim) <> "" Then
-            Msql = Msql & " WHERE (([X TABELLA SETTORE].settore) Like '" & SqlTesto(VdesStagione.Text) & "%') "
+            Msql = Msql & " WHERE (([X TABELLA SETTORE].SettoreDe) Like '" & SqlTesto(VdesStagione.Text) & "%') "
         End If
         Msql = Msql & " Order by SettoreDe"
         MyRicerca = New FRicerca

@@ -158,7 +158,7 @@ Partial Class FormDOCUMENTI
         '
         'XdataFatturaFine
         '
-        Me.XdataFatturaFine.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFatturaFine.CustomFormat = "dd/MM/yyyy"
         Me.XdataFatturaFine.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFatturaFine.Location = New System.Drawing.Point(624, 148)
         Me.XdataFatturaFine.Name = "XdataFatturaFine"
@@ -441,7 +441,7 @@ Partial Class FormDOCUMENTI
         '
         'XdataFatturaInizio
         '
-        Me.XdataFatturaInizio.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFatturaInizio.CustomFormat = "dd/MM/yyyy"
         Me.XdataFatturaInizio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFatturaInizio.Location = New System.Drawing.Point(224, 147)
         Me.XdataFatturaInizio.Name = "XdataFatturaInizio"
@@ -460,7 +460,7 @@ Partial Class FormDOCUMENTI
         '
         'XdataFine
         '
-        Me.XdataFine.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFine.CustomFormat = "dd/MM/yyyy"
         Me.XdataFine.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFine.Location = New System.Drawing.Point(624, 55)
         Me.XdataFine.Name = "XdataFine"
@@ -469,7 +469,7 @@ Partial Class FormDOCUMENTI
         '
         'xDataInizio
         '
-        Me.xDataInizio.CustomFormat = "dd/MM/AAAA"
+        Me.xDataInizio.CustomFormat = "dd/MM/yyyy"
         Me.xDataInizio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.xDataInizio.Location = New System.Drawing.Point(224, 51)
         Me.xDataInizio.Name = "xDataInizio"

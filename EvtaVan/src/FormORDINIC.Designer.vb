@@ -154,7 +154,7 @@ Partial Class FormORDINIC
         '
         'XdataFatturaFine
         '
-        Me.XdataFatturaFine.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFatturaFine.CustomFormat = "dd/MM/yyyy"
         Me.XdataFatturaFine.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFatturaFine.Location = New System.Drawing.Point(624, 152)
         Me.XdataFatturaFine.Name = "XdataFatturaFine"
@@ -427,7 +427,7 @@ Partial Class FormORDINIC
         '
         'XdataFatturaInizio
         '
-        Me.XdataFatturaInizio.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFatturaInizio.CustomFormat = "dd/MM/yyyy"
         Me.XdataFatturaInizio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFatturaInizio.Location = New System.Drawing.Point(224, 152)
         Me.XdataFatturaInizio.Name = "XdataFatturaInizio"
@@ -436,7 +436,7 @@ Partial Class FormORDINIC
         '
         'XdataFine
         '
-        Me.XdataFine.CustomFormat = "dd/MM/AAAA"
+        Me.XdataFine.CustomFormat = "dd/MM/yyyy"
         Me.XdataFine.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.XdataFine.Location = New System.Drawing.Point(624, 55)
         Me.XdataFine.Name = "XdataFine"
@@ -445,7 +445,7 @@ Partial Class FormORDINIC
         '
         'xDataInizio
         '
-        Me.xDataInizio.CustomFormat = "dd/MM/AAAA"
+        Me.xDataInizio.CustomFormat = "dd/MM/yyyy"
         Me.xDataInizio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.xDataInizio.Location = New System.Drawing.Point(224, 55)
         Me.xDataInizio.Name = "xDataInizio"

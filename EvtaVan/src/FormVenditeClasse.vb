@@ -97,7 +97,7 @@ Public Class FormVenditeClasse
         ' calendar year is used.
         If Vdata1.Text.Trim <> "__/__" AndAlso Vdata1.Text <> "" AndAlso Vdata1.Text.Trim <> "/" Then
             xDataDa = Vdata1.Text & "/" & Anno
-            xDataA = Vdata2.Text & "/" & Anno
+            xDataA = If(Vdata2.Text.Trim <> "__/__" AndAlso Vdata2.Text <> "" AndAlso Vdata2.Text.Trim <> "/", Vdata2.Text & "/" & Anno, "31/12/" & Anno)
         Else
             xDataDa = "01/01/" & Anno
             xDataA = "31/12/" & Anno
@@ -165,10 +165,10 @@ Public Class FormVenditeClasse
             mComando = mComando & " and ([ARTICOLI MAGAZZINO].[cod fornitore] >= '" & SqlTesto(VCodCli1.Text) & "' ) "
         End If
         ' The article range is applied only when the first code is filled; Codparte2 is then
-        ' always used as the upper bound.
+        ' the upper bound when it is filled too.
         If CodParte1.Text.Trim <> "" Then
             mComando = mComando & " and (TabellaMovMag.Codart >= '" & SqlTesto(CodParte1.Text) & "' ) "
-            mComando = mComando & " And (TabellaMovMag.Codart <= '" & SqlTesto(Codparte2.Text) & "' ) "
+            If Codparte2.Text.Trim <> "" Then mComando = mComando & " And (TabellaMovMag.Codart <= '" & SqlTesto(Codparte2.Text) & "' ) "
         End If
 
         If Vclasse1.Text.Trim <> "" Then
@@ -783,7 +783,7 @@ Public Class FormVenditeClasse
         Comando1 = "SELECT [X TABELLA SETTORE].settore, [X TABELLA SETTORE].SettoreDe "
         Comando1 += " FROM [X TABELLA SETTORE] "
         If Trim(VdesStagione.Text.Trim) <> "" Then
-            Comando1 = Comando1 & " WHERE (([X TABELLA SETTORE].settore) Like '" & SqlTesto(VdesStagione.Text) & "%') "
+            Comando1 = Comando1 & " WHERE (([X TABELLA SETTORE].SettoreDe) Like '" & SqlTesto(VdesStagione.Text) & "%') "
         End If
         Comando1 += " Order by SettoreDe"
         Me.MyRicerca = New RC.FRicerca

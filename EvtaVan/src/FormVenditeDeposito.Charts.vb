@@ -168,9 +168,8 @@ Partial Public Class FormVenditeDeposito
 
             If CodParte1.Text.Trim <> "" Then
                 Sqltemp = Sqltemp & " and (TabellaMovMag.Codart >= '" & CodParte1.Text.Replace("'", "''") & "' ) "
-                ' This upper bound is added whenever CodParte1 is filled, using Codparte2 as
-                ' typed.
-                Sqltemp = Sqltemp & " And (TabellaMovMag.Codart <= '" & Codparte2.Text.Replace("'", "''") & "' ) "
+                ' This upper bound is added when Codparte2 is filled too.
+                If Codparte2.Text.Trim <> "" Then Sqltemp = Sqltemp & " And (TabellaMovMag.Codart <= '" & Codparte2.Text.Replace("'", "''") & "' ) "
             End If
 
             If Vclasse1.Text.Trim <> "" Then

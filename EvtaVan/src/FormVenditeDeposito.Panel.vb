@@ -646,7 +646,7 @@ Partial Public Class FormVenditeDeposito
         Dim VstringaSql As String = "SELECT [X TABELLA SETTORE].settore, [X TABELLA SETTORE].SettoreDe "
         VstringaSql = VstringaSql & " FROM [X TABELLA SETTORE] "
         If Trim(VdesStagione.Text.Trim) <> "" Then
-            VstringaSql = VstringaSql & " WHERE (([X TABELLA SETTORE].settore) Like '" & Replace(VdesStagione.Text, "'", "''") & "%') "
+            VstringaSql = VstringaSql & " WHERE (([X TABELLA SETTORE].SettoreDe) Like '" & Replace(VdesStagione.Text, "'", "''") & "%') "
         End If
         VstringaSql = VstringaSql & " Order by SettoreDe"
 

@@ -314,7 +314,7 @@ Partial Public Class FormVenditeMensile
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        Cerca("SELECT [X TABELLA SETTORE].settore, [X TABELLA SETTORE].SettoreDe FROM [X TABELLA SETTORE] ", "[X TABELLA SETTORE].settore", "SettoreDe", Vstagione, VdesStagione, "Stagione" & Colonne)
+        Cerca("SELECT [X TABELLA SETTORE].settore, [X TABELLA SETTORE].SettoreDe FROM [X TABELLA SETTORE] ", "[X TABELLA SETTORE].SettoreDe", "SettoreDe", Vstagione, VdesStagione, "Stagione" & Colonne)
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click

@@ -140,7 +140,7 @@ Partial Public Class FormVenditeSettimana
             ' numbers.
             If CodParte1.Text.Trim <> "" Then
                 Sql = Sql & " and (TabellaMovMag.Codart >= '" & Replace(CodParte1.Text, "'", "''") & "' ) "
-                Sql = Sql & " And (TabellaMovMag.Codart <= '" & Replace(Codparte2.Text, "'", "''") & "' ) "
+                If Codparte2.Text.Trim <> "" Then Sql = Sql & " And (TabellaMovMag.Codart <= '" & Replace(Codparte2.Text, "'", "''") & "' ) "
             End If
             ' All dates in one query fall in the same year, so grouping by year gives at most one
             ' row per month.
@@ -312,7 +312,7 @@ Partial Public Class FormVenditeSettimana
 
             If CodParte1.Text.Trim <> "" Then
                 Sql = Sql & " and (TabellaMovMag.Codart >= '" & Replace(CodParte1.Text, "'", "''") & "' ) "
-                Sql = Sql & " And (TabellaMovMag.Codart <= '" & Replace(Codparte2.Text, "'", "''") & "' ) "
+                If Codparte2.Text.Trim <> "" Then Sql = Sql & " And (TabellaMovMag.Codart <= '" & Replace(Codparte2.Text, "'", "''") & "' ) "
             End If
             Sql = Sql & "Group by Year(TabellaMovMag.DataMov)"
 
