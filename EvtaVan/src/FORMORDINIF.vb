@@ -253,13 +253,15 @@ Public Class FormORDINIF
             VDTADOC2.Text = VDTADOC1.Text
         End If
 
-        ' When the lower order-date box is blank, XDataDa and XDataA keep Date's default value of
-        ' 1 January 0001. The String-to-Date assignment converts under the current culture and
-        ' throws InvalidCastException on text that is not a date.
+        ' When the lower order-date box is blank, XDataDa is the zero date 30/12/1899, so an upper
+        ' date alone still bounds the range. The String-to-Date assignment converts under the
+        ' current culture and throws InvalidCastException on text that is not a date.
         If Trim(VDTADOC1.Text) <> "" And VDTADOC1.Text <> "00.00.00" Then
             XDataDa = VDTADOC1.Text
-            XDataA = VDTADOC2.Text
+        Else
+            XDataDa = CDate("30/12/1899")
         End If
+        If Trim(VDTADOC2.Text) <> "" And VDTADOC2.Text <> "00.00.00" Then XDataA = VDTADOC2.Text
 
         ' Copying the lower bound here means XConsegnaA is always set below whenever a lower
         ' delivery date is given.

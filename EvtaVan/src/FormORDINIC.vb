@@ -277,12 +277,14 @@ Public Class FormORDINIC
             VDTADOC2.Text = VDTADOC1.Text
         End If
 
-        ' xDt1 and xDt2 are parsed only when a lower date exists. By this point a lone lower date
-        ' has already been copied into the upper box.
+        ' Without a lower date xDt1 is the zero date 30/12/1899, so an upper date alone still
+        ' bounds the range.
         If Trim(VDTADOC1.Text) <> "" And VDTADOC1.Text <> "00.00.00" Then
             xDt1 = CDate(VDTADOC1.Text)
-            xDt2 = CDate(VDTADOC2.Text)
+        Else
+            xDt1 = CDate("30/12/1899")
         End If
+        If Trim(VDTADOC2.Text) <> "" And VDTADOC2.Text <> "00.00.00" Then xDt2 = CDate(VDTADOC2.Text)
 
         If Trim(VDataPrevistaConsegna1.Text) <> "" And Trim(VDataPrevistaConsegna2.Text) = "" Then
             VDataPrevistaConsegna2.Text = VDataPrevistaConsegna1.Text
