@@ -76,10 +76,10 @@ Public Class FormSCADENZE
 
                 RecLV.SubItems.Add(Azione)   ''Icona azione
                 RecLV.SubItems.Add(z.Fields("FTipoScadenza").Value)
-                RecLV.SubItems.Add(z.Fields("Fdescrizione").Value)
-                RecLV.SubItems.Add(z.Fields("Fcliente").Value)
+                RecLV.SubItems.Add(Convert.ToString(z.Fields("Fdescrizione").Value))
+                RecLV.SubItems.Add(Convert.ToString(z.Fields("Fcliente").Value))
                 RecLV.SubItems.Add(z.Fields("NrScadenza").Value)
-                RecLV.SubItems.Add(z.Fields("MacroGruppo").Value)
+                RecLV.SubItems.Add(Convert.ToString(z.Fields("MacroGruppo").Value))
 
                 r = i
                 ' The five colour bands below do not overlap, so each row gets exactly one colour.

@@ -40,7 +40,7 @@ Public Class Fcalendario
             Appuntamento = New ComponentGo.Calendars.Appointment
             ' Padding and then keeping the right six characters gives a fixed-width number, so 42
             ' becomes "000042". The click handlers depend on this " Nr. " layout.
-            Appuntamento.Text = Strings.Left(T1.Fields("Fdescrizione").Value, 30) & " Nr. " & Strings.Right("000000" & T1.Fields("NrScadenza").Value, 6) & " Tipo " & T1.Fields("MacroGruppo").Value
+            Appuntamento.Text = Strings.Left(Convert.ToString(T1.Fields("Fdescrizione").Value), 30) & " Nr. " & Strings.Right("000000" & T1.Fields("NrScadenza").Value, 6) & " Tipo " & T1.Fields("MacroGruppo").Value
             Appuntamento.AllDayEvent = True
             ' Only the date part is kept. The appointment runs from midnight to 01:00 on the due
             ' day.
