@@ -468,6 +468,7 @@ Public Class FStampa
         End If
 
         T1.Open(strsql, DBcrx, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         If Not (T1.EOF And T1.BOF) Then
             T1.MoveFirst()
         End If
@@ -485,7 +486,10 @@ Public Class FStampa
                 MuoveARCDOC1FVF()
         End Select
         T1.Update()
-        T1.Close()
+        Finally
+            If T1.EditMode <> ADODB.EditModeEnum.adEditNone Then T1.CancelUpdate()
+            T1.Close()
+        End Try
 
     End Sub
 
