@@ -360,6 +360,7 @@ Public Class FormORDINIF
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -373,6 +374,7 @@ Public Class FormORDINIF
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
@@ -388,6 +390,7 @@ Public Class FormORDINIF
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
@@ -401,6 +404,7 @@ Public Class FormORDINIF
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub xDataInizio_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xDataInizio.ValueChanged

@@ -255,5 +255,6 @@ Public Class FTABELLE
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 End Class

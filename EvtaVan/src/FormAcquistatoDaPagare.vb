@@ -511,6 +511,7 @@ Public Class FormAcquistatoDaPagare
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -524,6 +525,7 @@ Public Class FormAcquistatoDaPagare
         MyRicerca.Vparametri = "Codice Fornitore S,S,Ragione Sociale,S,Ragione Sociale 2,S, ,S, ,S, ,A, ,S,150,400,400,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     ''' <summary>

@@ -338,6 +338,7 @@ End Sub
         MyRicerca.Vparametri = "Tipo Documento,S,Descrizione,S, ,S, ,S, ,S, ,S, ,S,150,300,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -353,6 +354,7 @@ End Sub
         MyRicerca.Vparametri = "Tipo Documento,S,Descrizione,S, ,S, ,S, ,S, ,S, ,S,150,300,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
@@ -369,6 +371,7 @@ End Sub
         MyRicerca.Vparametri = "Codice Cliente S,S,Ragione Sociale,S,Ragione Sociale 2,S, ,S, ,S, ,A, ,S,150,400,400,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
@@ -383,6 +386,7 @@ End Sub
         MyRicerca.Vparametri = "Codice Cliente S,S,Ragione Sociale,S,Ragione Sociale 2,S, ,S, ,S, ,A, ,S,150,400,400,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub XdataFatturaFine_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XdataFatturaFine.ValueChanged

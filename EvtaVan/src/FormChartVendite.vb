@@ -525,6 +525,7 @@ Public Class FormChartVendite
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
 
@@ -538,6 +539,7 @@ Public Class FormChartVendite
         MyRicerca.Vparametri = "Codice Cliente S,S,Ragione Sociale,S,Ragione Sociale 2,S, ,S, ,S, ,A, ,S,150,400,400,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
 
@@ -562,6 +564,7 @@ Public Class FormChartVendite
         MyRicercaArticoli.ShowDialog()
 
         MyRicercaArticoli.ListView1.Focus()
+        MyRicercaArticoli.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -583,6 +586,7 @@ Public Class FormChartVendite
         MyRicercaArticoli.ShowDialog()
 
         MyRicercaArticoli.ListView1.Focus()
+        MyRicercaArticoli.Dispose()
     End Sub
     Public Property VConnection() As ADODB.Connection
         Get

@@ -944,6 +944,7 @@ Public Class FormCorrispettiviOrario
         MyRicerca.Vparametri = "Codice Fornitore,S,Ragione Sociale,S,indirizzo,S,CAP ,S,Località ,S, ,A, ,S,100,400,400,100,200,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     ''' <summary>
@@ -958,6 +959,7 @@ Public Class FormCorrispettiviOrario
         MyRicercaArticoli.VConnection = Module1.DB1
         MyRicercaArticoli.ShowDialog()
         MyRicercaArticoli.ListView1.Focus()
+        MyRicercaArticoli.Dispose()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -978,6 +980,7 @@ Public Class FormCorrispettiviOrario
         MyRicerca.Vparametri = "Codice Classe 1,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     ''' <summary>
@@ -1005,6 +1008,7 @@ Public Class FormCorrispettiviOrario
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
@@ -1029,6 +1033,7 @@ Public Class FormCorrispettiviOrario
         MyRicerca.Vparametri = "Codice Classe 3,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
@@ -1048,6 +1053,7 @@ Public Class FormCorrispettiviOrario
         MyRicerca.Vparametri = "Marca 1,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
@@ -1067,6 +1073,7 @@ Public Class FormCorrispettiviOrario
         MyRicerca.Vparametri = "Stagione,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub FormVenditeSettimana_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.LocationChanged
@@ -1090,6 +1097,7 @@ Public Class FormCorrispettiviOrario
         MyRicerca.Vparametri = "Deposito,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     ''' <summary>

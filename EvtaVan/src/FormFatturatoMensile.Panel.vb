@@ -515,6 +515,7 @@ Partial Public Class FormFatturatoMensile
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -527,6 +528,7 @@ Partial Public Class FormFatturatoMensile
         MyRicercaArticoli.VConnection = DB1
         MyRicercaArticoli.ShowDialog()
         MyRicercaArticoli.ListView1.Focus()
+        MyRicercaArticoli.Dispose()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -538,6 +540,7 @@ Partial Public Class FormFatturatoMensile
         MyRicercaArticoli.VConnection = DB1
         MyRicercaArticoli.ShowDialog()
         MyRicercaArticoli.ListView1.Focus()
+        MyRicercaArticoli.Dispose()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -565,6 +568,7 @@ Partial Public Class FormFatturatoMensile
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -596,6 +600,7 @@ Partial Public Class FormFatturatoMensile
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
@@ -627,6 +632,7 @@ Partial Public Class FormFatturatoMensile
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
@@ -650,6 +656,7 @@ Partial Public Class FormFatturatoMensile
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
@@ -675,6 +682,7 @@ Partial Public Class FormFatturatoMensile
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
@@ -700,6 +708,7 @@ Partial Public Class FormFatturatoMensile
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub BNuovaRicerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNuovaRicerca.Click

@@ -621,6 +621,7 @@ Public Class FormVenditeClasse
         Me.MyRicerca.Vparametri = "Codice Fornitore,S,Ragione Sociale,S,indirizzo,S,CAP ,S,Località ,S, ,A, ,S,100,400,400,100,200,0,0"
         Me.MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        Me.MyRicerca.Dispose()
     End Sub
 
     ''' <summary>
@@ -633,6 +634,7 @@ Public Class FormVenditeClasse
         Me.MyRicercaArticoli.VConnection = DB1
         Me.MyRicercaArticoli.ShowDialog()
         MyRicercaArticoli.ListView1.Focus()
+        Me.MyRicercaArticoli.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -642,6 +644,7 @@ Public Class FormVenditeClasse
         Me.MyRicercaArticoli.VConnection = DB1
         Me.MyRicercaArticoli.ShowDialog()
         MyRicercaArticoli.ListView1.Focus()
+        Me.MyRicercaArticoli.Dispose()
     End Sub
     Private Sub FormOrdiniVendite_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
      Handles Me.LocationChanged
@@ -698,6 +701,7 @@ Public Class FormVenditeClasse
         Me.MyRicerca.Vparametri = "Codice Classe 1,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         Me.MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        Me.MyRicerca.Dispose()
     End Sub
 
     ''' <summary>
@@ -727,6 +731,7 @@ Public Class FormVenditeClasse
         Me.MyRicerca.Vparametri = "Codice Classe 2,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         Me.MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        Me.MyRicerca.Dispose()
     End Sub
 
     ''' <summary>
@@ -754,6 +759,7 @@ Public Class FormVenditeClasse
         Me.MyRicerca.Vparametri = "Codice Classe 3,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         Me.MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        Me.MyRicerca.Dispose()
     End Sub
 
 
@@ -773,6 +779,7 @@ Public Class FormVenditeClasse
         Me.MyRicerca.Vparametri = "Marca 1,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         Me.MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        Me.MyRicerca.Dispose()
     End Sub
 
     ''' <summary>
@@ -794,6 +801,7 @@ Public Class FormVenditeClasse
         Me.MyRicerca.Vparametri = "Stagione,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         Me.MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        Me.MyRicerca.Dispose()
     End Sub
     Public Property VConnection() As ADODB.Connection
         Get
@@ -960,6 +968,7 @@ Public Class FormVenditeClasse
         Me.MyRicerca.Vparametri = "Deposito,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         Me.MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        Me.MyRicerca.Dispose()
     End Sub
 
     Private Sub BnuovaRicerca_Click(sender As Object, e As EventArgs) Handles BnuovaRicerca.Click

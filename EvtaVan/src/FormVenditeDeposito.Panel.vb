@@ -515,6 +515,7 @@ Partial Public Class FormVenditeDeposito
 
         MyRicerca.ListView1.Focus()
 
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -530,6 +531,7 @@ Partial Public Class FormVenditeDeposito
 
         MyRicercaArticoli.ListView1.Focus()
 
+        MyRicercaArticoli.Dispose()
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
@@ -544,6 +546,7 @@ Partial Public Class FormVenditeDeposito
 
         MyRicercaArticoli.ListView1.Focus()
 
+        MyRicercaArticoli.Dispose()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -565,6 +568,7 @@ Partial Public Class FormVenditeDeposito
         MyRicerca.Vparametri = "Codice Classe 1,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -590,6 +594,7 @@ Partial Public Class FormVenditeDeposito
         MyRicerca.Vparametri = "Codice Classe 2,S,Descrizione,S,,S, ,S, ,S, ,A, ,S,100,400,0,0,0,0,0"
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
@@ -619,6 +624,7 @@ Partial Public Class FormVenditeDeposito
         MyRicerca.ShowDialog()
 
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
@@ -640,6 +646,7 @@ Partial Public Class FormVenditeDeposito
         MyRicerca.ShowDialog()
 
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
@@ -661,6 +668,7 @@ Partial Public Class FormVenditeDeposito
         MyRicerca.ShowDialog()
 
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
@@ -684,6 +692,7 @@ Partial Public Class FormVenditeDeposito
         MyRicerca.ShowDialog()
 
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
@@ -706,6 +715,7 @@ Partial Public Class FormVenditeDeposito
         MyRicerca.ShowDialog()
 
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
@@ -727,6 +737,7 @@ Partial Public Class FormVenditeDeposito
         MyRicerca.ShowDialog()
 
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub BnuovaRicerca_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BnuovaRicerca.Click

@@ -276,6 +276,7 @@ Partial Public Class FormVenditeMensile
         MyRicerca.Vparametri = Parametri
         MyRicerca.ShowDialog()
         MyRicerca.ListView1.Focus()
+        MyRicerca.Dispose()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -290,6 +291,7 @@ Partial Public Class FormVenditeMensile
         MyRicercaArticoli.VConnection = DB1
         MyRicercaArticoli.ShowDialog()
         MyRicercaArticoli.ListView1.Focus()
+        MyRicercaArticoli.Dispose()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click

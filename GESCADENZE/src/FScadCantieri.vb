@@ -159,6 +159,7 @@ Public Class FScadCantieri
     MyRicerca.Vparametri = "Scadenza Numero,D,Data Scadenza,C,Tipo,S,Descrizione,S,Cliente,S,Cantiere ,S,Data Chiusura ,C,100,100,100,300,200,200,100"
     MyRicerca.ShowDialog()
     MyRicerca.ListView1.Focus()
+    MyRicerca.Dispose()
   End Sub
 
   Private Sub VdataChiusura2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles VdataChiusura2.ValueChanged

@@ -192,6 +192,7 @@ Public Class FScadenze
         Me.MyRicerca.ShowDialog()
 
         Me.MyRicerca.ListView1.Focus()
+        Me.MyRicerca.Dispose()
     End Sub
 
     Private Sub VdataChiusura2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VdataChiusura2.ValueChanged

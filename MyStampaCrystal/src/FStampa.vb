@@ -446,6 +446,7 @@ Public Class FStampa
             .txtAllegato.Text = Destinazione.Text
         End With
         Formmail.ShowDialog()
+        Formmail.Dispose()
 
     End Sub
 

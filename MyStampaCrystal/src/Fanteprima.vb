@@ -35,4 +35,12 @@ Public Class Fanteprima
 
     End Sub
 
+    ''' <summary>
+    ''' The previewed report is closed with the window, as print and export close theirs.
+    ''' </summary>
+    Private Sub Fanteprima_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim report As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        If report IsNot Nothing Then report.Close() : report.Dispose()
+    End Sub
+
 End Class

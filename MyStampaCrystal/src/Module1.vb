@@ -70,6 +70,7 @@ Module Module1
         Dim LowCharsForm As New Fanteprima
 
         LowCharsForm.ShowDialog()
+        LowCharsForm.Dispose()
 
     End Sub
 
