@@ -33,6 +33,19 @@ Public Class DocumentiTest
         Assert.Equal({"01/01/2024|31/03/2024|005|005"}, Saved("FormDocumenti", "FPARAM5, FPARAM6, FPARAM7, FPARAM8"))
     End Sub
 
+    ' An upper document date alone lists the documents up to that date.
+    <Theory>
+    <InlineData("FormDocumenti", "15/02/2024", "1 2")>
+    <InlineData("FormORDINIC", "02/03/2024", "10 11")>
+    <InlineData("FormORDINIF", "05/01/2024", "20")>
+    Public Sub AnUpperDateAloneListsTheDocumentsUpToIt(application As String, upTo As String, numbers As String)
+        Dim f = Open(application)
+        Raise(Member(f, "BotCerca"), "Click")
+        Member(f, "VDTADOC2").Text = upTo
+        Raise(Member(f, "Button3"), "Click")
+        Assert.Equal(numbers, String.Join(" ", Grid(CType(Member(f, "DataGridView1"), DataGridView)).Select(Function(r) r.Split("|"c)(0))))
+    End Sub
+
     <Fact>
     Public Sub AfterAWrongDateBlankDatesSearchWithoutAMessage()
         Dim f = CType(Open("FormDocumenti"), FormDOCUMENTI)

@@ -36,6 +36,10 @@ Public Class ScadenzeTest
         Raise(f.Button3, "Click")
         Assert.Equal({"4", "1"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(5).Text))
         Assert.Equal({f.VDTADOC1.Text & "|" & f.VDTADOC2.Text}, Saved("FormSCADENZE", "FPARAM1, FPARAM2"))
+        Raise(f.BotCerca, "Click")
+        f.VDTADOC1.Text = ""
+        Raise(f.Button3, "Click")
+        Assert.Equal({"2", "3", "4", "1"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(5).Text))
     End Sub
 
     <Fact>

@@ -42,6 +42,7 @@ Public Class SplashTest
             .Vpassw.Text = typed
             Dim said = Modal(Sub() Raise(.Command1, "Click"))
             Dim fading = .Timer1.Enabled
+            If fading Then Raise(.Vpassw, "KeyDown", New KeyEventArgs(Keys.Return)) ' Enter again while it fades changes nothing
             .Timer1.Enabled = False ' its ticks fade to FMENU, whose Load ends the process at the licence check
             Assert.Equal(accepted, fading)
             If accepted Then

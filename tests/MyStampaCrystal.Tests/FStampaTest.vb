@@ -113,7 +113,9 @@ Public Class FStampaTest
                    F.Banteprima.PerformClick()
                End Sub, AddressOf ChiudiAnteprima)
         ' ARCDOCTIPDOC0F: folder VENDITE, FFASCICOLO 2 = a subfolder named after FCAMPO1.
-        Assert.Contains("Vite zincata", New ExtractPDF().ConvertToText(Dir & "VENDITE\ROSSI\FT7.PDF", Nothing))
+        Dim Archiviato = New ExtractPDF().ConvertToText(Dir & "VENDITE\ROSSI\FT7.PDF", Nothing)
+        Assert.Contains("Vite zincata", Archiviato)
+        Assert.Contains("FATTURA 7", Archiviato) ' the formula shown in the preview
         Assert.Contains("Dado cieco", VDESCRFULLTEXT)
         Dim R As New ADODB.Recordset
         R.Open("SELECT FCODICE, FCAMPO1, FCAMPO2, FCAMPO3, FCAMPO4 FROM ARCDOC0F WHERE FTIPODOC = 'DOCUMENTI DI VENDITA'", Db, 1, 3)

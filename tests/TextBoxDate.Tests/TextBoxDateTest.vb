@@ -28,10 +28,37 @@ Public Class TextBoxDateTest
             t.Start()
             Dim box = Leave("32132024")
             Assert.Equal("__/__/____", box.Text)
-            Assert.Equal(Color.LightCoral, box.Controls.OfType(Of TextBox).First().BackColor)
+            Dim inner = box.Controls.OfType(Of TextBox).First()
+            Assert.Equal(Color.LightCoral, inner.BackColor)
+            inner.Text = "15032024"
+            box.FindForm().Controls(1).Focus()
+            Application.DoEvents()
+            Assert.Equal(SystemColors.Window, inner.BackColor) ' a corrected date is no longer marked
             box.FindForm().Dispose()
         End Using
         Assert.Equal({"ATTENZIONE DATA  ERRATA"}, warnings)
+    End Sub
+
+    ' Backspace and Delete edit the date that code set: Delete before a separator pulls the later digits
+    ' left past it, and the separators stay where they are.
+    <Fact>
+    Public Sub EditingKeysWorkOnTheDateSetAndKeepTheSeparators()
+        Dim box = Leave("")
+        Dim inner = box.Controls.OfType(Of TextBox).First()
+        box.Text = "15/03/2024"
+        inner.SelectionStart = 10
+        Press(inner, New KeyPressEventArgs(ChrW(8)))
+        Assert.Equal("15/03/202_", inner.Text)
+        inner.SelectionStart = 2
+        Press(inner, New KeyEventArgs(Keys.Delete))
+        Assert.Equal("15/32/02__", inner.Text)
+        box.FindForm().Dispose()
+    End Sub
+
+    ' Raises the key event on the inner box, as the keyboard does.
+    Private Shared Sub Press(inner As TextBox, e As EventArgs)
+        Dim name = If(TypeOf e Is KeyPressEventArgs, "OnKeyPress", "OnKeyDown")
+        GetType(TextBox).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(inner, {e})
     End Sub
 
     ' Types the text into the box on a shown form, then moves the focus away; the caller disposes the form.
