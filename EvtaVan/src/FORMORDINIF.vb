@@ -240,6 +240,10 @@ Public Class FormORDINIF
             VTipDoc2.Text = VTipDoc1.Text
         End If
 
+        If Trim(VCodCli1.Text) <> "" And Trim(VCodCli2.Text) = "" Then
+            VCodCli2.Text = VCodCli1.Text
+        End If
+
         VDataPrevistaConsegna1.Text = FormData(VDataPrevistaConsegna1.Text)
         VDataPrevistaConsegna2.Text = FormData(VDataPrevistaConsegna2.Text)
         VDTADOC1.Text = FormData(VDTADOC1.Text)
@@ -286,8 +290,7 @@ Public Class FormORDINIF
         stringasql = stringasql & " WHERE (TESTORDF0F.BNumeroInterno <> 0 ) "
 
         ' Each range filter is added only when its upper box is filled. A lower supplier code on
-        ' its own adds no filter, because it is never copied into the upper box as the number,
-        ' type and date bounds are.
+        ' its own was copied into the upper box above, as the number, type and date bounds are.
         If VCodCli2.Text.Trim <> "" Then
             stringasql = stringasql & "and (TESTORDF0F.BcodiceCliente >= '" & VCodCli1.Text.Replace("'", "''") & "' ) And (TESTORDF0F.BcodiceCliente <= '" & VCodCli2.Text.Replace("'", "''") & "' ) "
         End If

@@ -50,6 +50,8 @@ Public Class FormAcquistatoDaPagare
         If VANNO.Text.Trim.Trim = "" Then
             VANNO.Text = Year(Today)
         End If
+        ' A single supplier code becomes the range from that supplier to itself.
+        If VCodCli1.Text.Trim <> "" And VCodCli2.Text.Trim = "" Then VCodCli2.Text = VCodCli1.Text
 
         For I As Integer = 1 To 12
 

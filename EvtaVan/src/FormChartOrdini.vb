@@ -193,6 +193,7 @@ Public Sub CompilaSQL()
     If VANNO.Text.Trim.Trim = "" Then VANNO.Text = Year(Today())
 
     If Trim(VTipDoc1.Text) <> "" And Trim(VTipDoc2.Text) = "" Then VTipDoc2.Text = VTipDoc1.Text
+    If Trim(VCodCli1.Text) <> "" And Trim(VCodCli2.Text) = "" Then VCodCli2.Text = VCodCli1.Text
 
 
     ' FormData runs before the lower date is copied to the upper one, so both bounds reach

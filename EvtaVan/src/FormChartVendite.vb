@@ -214,7 +214,7 @@ Public Class FormChartVendite
 
             .ShowXAxis = True
 
-            .Style = Super2d3dGraphLibrary.STYLE2D3D.A2D3D_STACKED_100
+            .Style = Super2d3dGraphLibrary.STYLE2D3D.VerticalBar2D
 
 
             ' The format "0" shows quantities rounded to whole numbers on values and Y axis.
@@ -413,6 +413,10 @@ Public Class FormChartVendite
         If Trim((CodParte1.Text)) <> "" And Trim((Codparte2.Text)) = "" Then
             Codparte2.Text = CodParte1.Text
 
+        End If
+        ' A single client code likewise becomes the range from that client to itself.
+        If Trim((VCodCli1.Text)) <> "" And Trim((VCodCli2.Text)) = "" Then
+            VCodCli2.Text = VCodCli1.Text
         End If
 
         StringaSql = "Select STATV00F.SANNO,STATV00F.ACODICE,ARTICOLI0F.Adescrizione, "

@@ -256,10 +256,9 @@ Public Class FormCorrispettiviOrario
             Msql = Msql & " AND TabellaMovMag.Ora >= '" & OraInizio & "' "
             Msql = Msql & " AND TabellaMovMag.Ora <= '" & OraFine & "' "
 
-            ' The supplier code works only as a lower bound: every supplier code from this value
-            ' upward passes.
+            ' Only the articles of the supplier picked pass.
             If Me.VCodCli1.Text.Trim <> "" Then
-                Msql = Msql & " and ([ARTICOLI MAGAZZINO].[cod fornitore] >= '" & SqlTesto(Me.VCodCli1.Text) & "' ) "
+                Msql = Msql & " and ([ARTICOLI MAGAZZINO].[cod fornitore] = '" & SqlTesto(Me.VCodCli1.Text) & "' ) "
             End If
 
             ' Once a start article is given, the end article is applied as the upper bound when it

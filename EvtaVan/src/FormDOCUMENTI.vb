@@ -28,7 +28,8 @@ Public Class FormDOCUMENTI
     End Sub
     Public Sub CaricaGriglia()
         Dim Stringasql As String
-        Stringasql = "Select BnumeroInterno,Banno,BtipoDocumento,BdataDocumento,BdescrizioneCliente, BNrBolla,TESTDOC0F.BNrFattura,TESTDOC0F.BDataFattura,TESTDOC0F.BDataBolla " & _
+        ' The bill fields take the names CompilaGriglia reads; these tables hold no bill total.
+        Stringasql = "Select BnumeroInterno,Banno,BtipoDocumento As [modello bolla],BdataDocumento,BdescrizioneCliente, BNrBolla As [numero bolla],TESTDOC0F.BNrFattura,TESTDOC0F.BDataFattura,TESTDOC0F.BDataBolla As [data bolla], Null As [Totale Bolla] " & _
                      "From RIGDOC0F,TESTDOC0F " & _
                      "Where (BtipoDocumento = 'BO' ) " & _
                      "And (TESTDOC0F.Banno = " & Year(Today) & " ) " & _
@@ -307,6 +308,9 @@ NoDati:
         If Trim(VTipDoc1.Text) <> "" And Trim(VTipDoc2.Text) = "" Then
             VTipDoc2.Text = VTipDoc1.Text
         End If
+        If Trim(VCodCli1.Text) <> "" And Trim(VCodCli2.Text) = "" Then
+            VCodCli2.Text = VCodCli1.Text
+        End If
 
         ' Dates are normalised before the blank-bound defaulting below, so a copied bound carries
         ' the same format as its source.
@@ -341,8 +345,9 @@ NoDati:
         Stringasql = Stringasql & "FROM [Tabella Bolle] "
         ' Rows whose numero bolla is 0 never appear, whatever the other bounds.
         Stringasql = Stringasql & " WHERE ([Tabella Bolle].[numero bolla] <> 0 ) "
-        ' The customer range applies only when the upper code is filled. An empty lower code
-        ' compares as '', which sorts before every code, so there is then no floor.
+        ' The customer range applies when the upper code is filled, as it is from a lone lower
+        ' code. An empty lower code compares as '', which sorts before every code, so there is
+        ' then no floor.
         If VCodCli2.Text.Trim <> "" Then
             Stringasql = Stringasql & "and ([Tabella Bolle].[cod cliente] >= '" & Replace(VCodCli1.Text, "'", "''") & "' ) " & _
                                       "And ([Tabella Bolle].[cod cliente] <= '" & Replace(VCodCli2.Text, "'", "''") & "' ) "
@@ -352,6 +357,12 @@ NoDati:
             ' "000001" reaches the query as " 1".
             Stringasql = Stringasql & "and ([Tabella Bolle].[numero bolla] >= " & Str(Val(VnrDoc1.Text)) & " ) " & _
                                       "And ([Tabella Bolle].[numero bolla] <= " & Str(Val(VnrDoc2.Text)) & " ) "
+        End If
+        ' The document type is the bill's model, the grid's STipoDocumento column. The invoice
+        ' number and date bounds have no column in [Tabella Bolle].
+        If VTipDoc2.Text.Trim <> "" Then
+            Stringasql = Stringasql & "and ([Tabella Bolle].[modello bolla] >= '" & Replace(VTipDoc1.Text, "'", "''") & "' ) " & _
+                                      "And ([Tabella Bolle].[modello bolla] <= '" & Replace(VTipDoc2.Text, "'", "''") & "' ) "
         End If
         If (VDTADOC2.Text <> "") And VDTADOC2.Text <> "00.00.00" Then
             Stringasql = Stringasql & "and ([Tabella Bolle].[data bolla] >= " & DataConv(Dtadoc1) & " ) " & _

@@ -164,7 +164,7 @@ Partial Public Class FormFatturatoMensile
             If VCodCli1.Text.Trim <> "" Then
                 ' Quotes are doubled so typed text stays inside the SQL string literal; the same
                 ' is done for every filter below.
-                STR0 += " and ([ARTICOLI MAGAZZINO].[cod fornitore] >= '" & Replace(VCodCli1.Text, "'", "''") & "' ) "
+                STR0 += " and ([ARTICOLI MAGAZZINO].[cod fornitore] = '" & Replace(VCodCli1.Text, "'", "''") & "' ) "
             End If
 
             'Si aggiungono i campi del codice parte

@@ -264,6 +264,10 @@ Public Class FormORDINIC
             VTipDoc2.Text = VTipDoc1.Text
         End If
 
+        If Trim(VCodCli1.Text) <> "" And Trim(VCodCli2.Text) = "" Then
+            VCodCli2.Text = VCodCli1.Text
+        End If
+
         ' Dates are run through FormData before the emptiness checks, and "00.00.00" is then
         ' treated like an empty date.
         VDataPrevistaConsegna1.Text = FormData(VDataPrevistaConsegna1.Text)
@@ -301,8 +305,8 @@ Public Class FormORDINIC
         ' This always-present clause lets every optional condition below start with "and".
         StringaSql += " WHERE (TESTORDC0F.BNumeroInterno <> 0 ) "
 
-        ' Each filter is added only when its upper box is filled. The customer code upper box is
-        ' never filled from the lower one, so a lower code on its own adds no filter.
+        ' Each filter is added only when its upper box is filled; a lower customer code on its own
+        ' was copied into the upper box above.
         If VCodCli2.Text.Trim() <> "" Then
             ' Single quotes are doubled so the typed text stays inside its SQL string literal.
             StringaSql += "and (TESTORDC0F.BcodiceCliente >= '" & Replace(VCodCli1.Text, "'", "''") & "' ) And (TESTORDC0F.BcodiceCliente <= '" & Replace(VCodCli2.Text, "'", "''") & "' ) "

@@ -102,7 +102,8 @@ Public Class FormOrdinatoFornMensile
         If Vdata1.Text <> "__/__/____" And Vdata1.Text <> "00.00.00" Then
 
             MeseOriginale = Month(Vdata1.Text)
-            MeseFinale = Month(Vdata2.Text)
+            ' An empty end date runs to December.
+            If Vdata2.Text <> "__/__/____" And Vdata2.Text <> "00.00.00" Then MeseFinale = Month(Vdata2.Text) Else MeseFinale = 12
 
             Anno = Year(Vdata1.Text)
         Else
@@ -393,6 +394,8 @@ Public Class FormOrdinatoFornMensile
         If VANNO.Text.Trim.Trim = "" And Vdata1.Text = "__/__/____" Then
             Exit Sub
         End If
+        ' A single supplier code becomes the range from that supplier to itself.
+        If VCodCli1.Text.Trim <> "" And VCodCli2.Text.Trim = "" Then VCodCli2.Text = VCodCli1.Text
 
 
         Chart1.Series.Clear()

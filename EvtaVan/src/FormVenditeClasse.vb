@@ -161,8 +161,8 @@ Public Class FormVenditeClasse
         mComando = mComando & " AND TabellaMovMag.DataMov >= " & DataConv(xDataDa) & " "
         mComando = mComando & " AND TabellaMovMag.DataMov <= " & DataConv(xDataA) & " "
         If VCodCli1.Text.Trim <> "" Then
-            ' Only a lower bound is applied to the supplier code here.
-            mComando = mComando & " and ([ARTICOLI MAGAZZINO].[cod fornitore] >= '" & SqlTesto(VCodCli1.Text) & "' ) "
+            ' Only the articles of the supplier picked are counted.
+            mComando = mComando & " and ([ARTICOLI MAGAZZINO].[cod fornitore] = '" & SqlTesto(VCodCli1.Text) & "' ) "
         End If
         ' The article range is applied only when the first code is filled; Codparte2 is then
         ' the upper bound when it is filled too.

@@ -163,7 +163,7 @@ Partial Public Class FormVenditeDeposito
 
 
             If VCodCli1.Text.Trim <> "" Then
-                Sqltemp = Sqltemp & " and ([ARTICOLI MAGAZZINO].[cod fornitore] >= '" & VCodCli1.Text.Replace("'", "''") & "' ) "
+                Sqltemp = Sqltemp & " and ([ARTICOLI MAGAZZINO].[cod fornitore] = '" & VCodCli1.Text.Replace("'", "''") & "' ) "
             End If
 
             If CodParte1.Text.Trim <> "" Then

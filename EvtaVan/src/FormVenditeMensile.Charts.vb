@@ -180,9 +180,8 @@ Partial Public Class FormVenditeMensile
             'FILTRO CODICE CLIENTE'
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''
             If VCodCli1.Text.Trim <> "" Then
-                ' Only a lower bound is applied here. Every supplier code from this value upward
-                ' is included.
-                testolAVORO = testolAVORO & " and ([ARTICOLI MAGAZZINO].[cod fornitore] >= '" & VCodCli1.Text.Replace("'", "''") & "' ) "
+                ' Only the articles of the supplier picked are included.
+                testolAVORO = testolAVORO & " and ([ARTICOLI MAGAZZINO].[cod fornitore] = '" & VCodCli1.Text.Replace("'", "''") & "' ) "
             End If
             'Da QUI
             If CodParte1.Text.Trim <> "" Then

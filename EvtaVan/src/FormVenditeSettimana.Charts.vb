@@ -38,6 +38,8 @@ Partial Public Class FormVenditeSettimana
 
         Totale = 0
         Aggreg = "Analisi Venduto per Mese / Anno "
+        ' A single customer code becomes the range from that customer to itself.
+        If VCodCli1.Text.Trim <> "" And VCodCli2.Text.Trim = "" Then VCodCli2.Text = VCodCli1.Text
 
         ' A year or a start date is required; "__/__/____" is the text of the empty date mask.
         ' With neither, nothing is drawn or saved.
@@ -46,7 +48,8 @@ Partial Public Class FormVenditeSettimana
         ' always comes from Vdata1, so every query stays inside that one year.
         If Vdata1.Text <> "__/__/____" And Vdata1.Text <> "00.00.00" Then
             x = DateAndTime.Month(CType(Vdata1.Text, Date))
-            Y = DateAndTime.Month(CType(Vdata2.Text, Date))
+            ' An empty end date runs to December.
+            If Vdata2.Text <> "__/__/____" And Vdata2.Text <> "00.00.00" Then Y = DateAndTime.Month(CType(Vdata2.Text, Date)) Else Y = 12
             VANNO.Text = DateAndTime.Year(CType(Vdata1.Text, Date))
         Else
             ' Without dates the whole of VANNO is covered, January to December.
@@ -101,14 +104,14 @@ Partial Public Class FormVenditeSettimana
             ' Only the first month starts on Vdata1's day and only the last month ends on Vdata2's
             ' day. For example, 15/03 to 10/05 queries 15/03 onward, then April from 01/04, then
             ' May up to 10/05. Other months end on their last day in VANNO.
-            If xMese = x AndAlso Vdata1.Text <> "__/__/____" Then
+            If xMese = x AndAlso Vdata1.Text <> "__/__/____" AndAlso Vdata1.Text <> "00.00.00" Then
                 Dim pp As Integer
                 pp = DateAndTime.Day(CType(Vdata1.Text, Date))
                 Gg = (pp).ToString.PadLeft(2, "0")
             Else
                 Gg = "01"
             End If
-            If xMese = Y AndAlso Vdata2.Text <> "__/__/____" Then
+            If xMese = Y AndAlso Vdata2.Text <> "__/__/____" AndAlso Vdata2.Text <> "00.00.00" Then
                 Dim pp As Integer
                 pp = DateAndTime.Day(CType(Vdata2.Text, Date))
 
@@ -151,9 +154,12 @@ Partial Public Class FormVenditeSettimana
 
             Cursor.Current = Cursors.Arrow()
             Do While RsQuery.EOF = False
-                ' A month that returns no row keeps its zero from Array.Clear.
+                ' A month that returns no row, or whose movements have no receipt (a null SUM),
+                ' keeps its zero from Array.Clear.
+                If Not IsDBNull(RsQuery.Fields("Qta1").Value) Then
                 Totale = Totale + RsQuery.Fields("Qta1").Value
                 QtaVenduta(xMese) = RsQuery.Fields("Qta1").Value
+                End If
                 RsQuery.MoveNext()
                 ContaRecord = ContaRecord + 1
                 ' All twelve labels are rewritten after every row, so months not yet queried show
@@ -237,11 +243,12 @@ Partial Public Class FormVenditeSettimana
         Dim DataWeek As Date
         Totale = 0
         Aggreg = "Analisi Venduto per Settimana "
+        If VCodCli1.Text.Trim <> "" And VCodCli2.Text.Trim = "" Then VCodCli2.Text = VCodCli1.Text
 
         If VANNO.Text.Trim = "" And (Vdata1.Text = "__/__/____" Or Vdata1.Text = "00.00.00") Then Exit Sub
         If Vdata1.Text <> "__/__/____" And Vdata1.Text <> "00.00.00" Then
             x = DatePart(DateInterval.WeekOfYear, CType(Vdata1.Text, Date), FirstDayOfWeek.Monday)
-            Y = DatePart(DateInterval.WeekOfYear, CType(Vdata2.Text, Date), FirstDayOfWeek.Monday)
+            If Vdata2.Text <> "__/__/____" And Vdata2.Text <> "00.00.00" Then Y = DatePart(DateInterval.WeekOfYear, CType(Vdata2.Text, Date), FirstDayOfWeek.Monday) Else Y = 52
             VANNO.Text = DateAndTime.Year(CType(Vdata1.Text, Date))
         Else
             x = 1
@@ -322,8 +329,10 @@ Partial Public Class FormVenditeSettimana
             ' Grouping by year gives one row here, except for a span that crosses into the next
             ' year.
             Do While RsQuery.EOF = False
+                If Not IsDBNull(RsQuery.Fields("Qta1").Value) Then
                 Vetto = RsQuery.Fields("Qta1").Value
                 Totale = Totale + RsQuery.Fields("Qta1").Value
+                End If
                 ContaRecord = ContaRecord + 1
 
                 RsQuery.MoveNext()

@@ -77,6 +77,8 @@ Public Class FormVendutoDaIncassare
         If VANNO.Text.Trim.Trim = "" Then
             VANNO.Text = Year(Today)
         End If
+        ' A single customer code becomes the range from that customer to itself.
+        If VCodCli1.Text.Trim <> "" And VCodCli2.Text.Trim = "" Then VCodCli2.Text = VCodCli1.Text
 
         For ico = 1 To 12
 

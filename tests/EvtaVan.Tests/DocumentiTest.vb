@@ -9,7 +9,7 @@ Public Class DocumentiTest
     Public Sub New()
         MyBase.New({"INSERT INTO [Tabella Bolle] ([numero bolla], [data bolla], [modello bolla], [cod cliente], BdescrizioneCliente, [Totale Bolla]) VALUES " &
                     "(1, '2024-02-01 00:00:00', 'BO', '005', 'ROSSI SPA', 120.5), (2, '2024-02-10 00:00:00', 'BO', '006', 'BIANCHI', 80), " &
-                    "(3, '2024-05-01 00:00:00', 'BO', '005', 'ROSSI SPA', 10), (0, '2024-02-01 00:00:00', 'BO', '005', 'ROSSI SPA', 1)",
+                    "(3, '2024-05-01 00:00:00', 'BO', '005', 'ROSSI SPA', 10), (0, '2024-02-01 00:00:00', 'BO', '005', 'ROSSI SPA', 1), (4, '2024-06-01 00:00:00', 'FT', '007', 'VERDI', 5)",
                     "INSERT INTO TESTORDC0F (BNumeroInterno, Banno, BtipoDocumento, BdataDocumento, BcodiceCliente, BdescrizioneCliente, DataPrevistaConsegna, BNrVostroRif) VALUES " &
                     "(10, 2024, 'OC', '2024-03-01 00:00:00', '005', 'ROSSI SPA', '2024-04-15 00:00:00', 7), (11, 2024, 'OC', '2024-03-02 00:00:00', '006', 'BIANCHI', '2024-06-15 00:00:00', 8), " &
                     "(12, 2024, 'OX', '2024-03-03 00:00:00', '005', 'ROSSI SPA', '2024-04-20 00:00:00', 9)",
@@ -17,7 +17,10 @@ Public Class DocumentiTest
                     "(20, 2024, 'OF', '2024-01-05 00:00:00', 'F1', 'FORNITORE UNO', '2024-02-01 00:00:00'), (21, 2024, 'OF', '2024-07-05 00:00:00', 'F2', 'FORNITORE DUE', '2024-08-01 00:00:00'), " &
                     "(22, 2024, 'OF', '2024-01-06 00:00:00', 'F3', 'FORNITORE TRE', '2024-02-02 00:00:00')",
                     "INSERT INTO TABELLE0F (Ttipo, Tkey, Tdescrizione) VALUES ('TIPO DOCUMENTO', 'OC', 'ORDINE CLIENTE'), ('TIPO DOCUMENTO', 'OF', 'ORDINE FORNITORE')",
-                    "INSERT INTO CLIENTI0F (Ccodice, CragSoc1, CragSoc2) VALUES ('005', 'ROSSI SPA', 'MILANO')"})
+                    "INSERT INTO CLIENTI0F (Ccodice, CragSoc1, CragSoc2) VALUES ('005', 'ROSSI SPA', 'MILANO')",
+                    "INSERT INTO TESTDOC0F (BNumeroInterno, Banno, BtipoDocumento, BdataDocumento, BdescrizioneCliente, BNrBolla, BDataBolla) VALUES " &
+                    $"(1, {Today.Year}, 'BO', '{Today.Year}-03-02 00:00:00', 'ROSSI SPA', 31, '{Today.Year}-03-02 00:00:00'), (2, {Today.Year - 1}, 'BO', '{Today.Year - 1}-03-02 00:00:00', 'BIANCHI', 32, '{Today.Year - 1}-03-02 00:00:00')",
+                    $"INSERT INTO RIGDOC0F (BDnumeroInterno, BDanno, BDtipoDocumento) VALUES (1, {Today.Year}, 'BO'), (1, {Today.Year}, 'BO'), (2, {Today.Year - 1}, 'BO')"})
     End Sub
 
     <Fact>
@@ -33,15 +36,20 @@ Public Class DocumentiTest
         Assert.Equal({"01/01/2024|31/03/2024|005|005"}, Saved("FormDocumenti", "FPARAM5, FPARAM6, FPARAM7, FPARAM8"))
     End Sub
 
-    ' An upper document date alone lists the documents up to that date.
+    ' An upper document date alone lists the documents up to that date; a lower customer code or type alone, that
+    ' customer's or type's.
     <Theory>
-    <InlineData("FormDocumenti", "15/02/2024", "1 2")>
-    <InlineData("FormORDINIC", "02/03/2024", "10 11")>
-    <InlineData("FormORDINIF", "05/01/2024", "20")>
-    Public Sub AnUpperDateAloneListsTheDocumentsUpToIt(application As String, upTo As String, numbers As String)
+    <InlineData("FormDocumenti", "VDTADOC2", "15/02/2024", "1 2")>
+    <InlineData("FormORDINIC", "VDTADOC2", "02/03/2024", "10 11")>
+    <InlineData("FormORDINIF", "VDTADOC2", "05/01/2024", "20")>
+    <InlineData("FormDocumenti", "VCodCli1", "006", "2")>
+    <InlineData("FormDocumenti", "VTipDoc1", "FT", "4")>
+    <InlineData("FormORDINIC", "VCodCli1", "006", "11")>
+    <InlineData("FormORDINIF", "VCodCli1", "F2", "21")>
+    Public Sub OneBoundAloneListsTheDocumentsItBounds(application As String, box As String, value As String, numbers As String)
         Dim f = Open(application)
         Raise(Member(f, "BotCerca"), "Click")
-        Member(f, "VDTADOC2").Text = upTo
+        Member(f, box).Text = value
         Raise(Member(f, "Button3"), "Click")
         Assert.Equal(numbers, String.Join(" ", Grid(CType(Member(f, "DataGridView1"), DataGridView)).Select(Function(r) r.Split("|"c)(0))))
     End Sub
@@ -59,6 +67,14 @@ Public Class DocumentiTest
                                Raise(f.Button3, "Click")
                            End Sub))
         Assert.Equal({"00.00.00", "2|10/02/2024|BO|BIANCHI|80"}, {f.VDTADOC1.Text}.Concat(Grid(f.DataGridView1)))
+    End Sub
+
+    ' CaricaGriglia lists this year's delivery notes from TESTDOC0F, each once whatever its rows.
+    <Fact>
+    Public Sub CaricaGrigliaListsThisYearsDeliveryNotes()
+        Dim f = CType(Open("FormDocumenti"), FormDOCUMENTI)
+        f.CaricaGriglia()
+        Assert.Equal({$"31|02/03/{Today.Year}|BO|ROSSI SPA"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Take(4).Select(Function(c) CStr(c.Value)))))
     End Sub
 
     <Fact>

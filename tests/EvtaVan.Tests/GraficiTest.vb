@@ -23,8 +23,7 @@ Public Class GraficiTest
         Dim f = CType(Open("FormChartOrdini"), FormChartOrdini)
         Raise(f.BotCerca, "Click")
         f.VANNO.Text = "2024"
-        f.VCodCli1.Text = "5"
-        f.VCodCli2.Text = "5"
+        f.VCodCli1.Text = "5" ' one customer code alone
         Raise(f.Button3, "Click")
         Assert.Equal({100.0, 0, 250, 0, 0, 0, 0, 0, 0, 0, 0, 40}, f.Super2d3dGraph1.Series(0).Cast(Of Double))
         Assert.Equal({"2024|5|5"}, Saved("FormChartOrdini", "FPARAM5, FPARAM13, FPARAM14"))
@@ -53,6 +52,11 @@ Public Class GraficiTest
         Assert.Equal({111.0, 112, 113, 114, 115, 116, 117, 118, 119, 120, 121, 122}, f.Super2d3dGraph1.Series(0).Cast(Of Double))
         Assert.Equal("Anno : 2024 Cliente : 5 a Cliente : 6 Articolo : A1 a Articolo : A2", f.Super2d3dGraph1.Title)
         Assert.Equal({"2024|A1|A2|5|6"}, Saved("FormChartVendite", "FPARAM1, FPARAM3, FPARAM4, FPARAM5, FPARAM6"))
+        Raise(f.BotCerca, "Click")
+        f.VCodCli1.Text = "9" ' one client code alone
+        f.VCodCli2.Text = ""
+        Raise(f.Button5, "Click")
+        Assert.Equal(Enumerable.Repeat(500.0, 12), f.Super2d3dGraph1.Series(0).Cast(Of Double))
     End Sub
 
     <Fact>

@@ -32,6 +32,11 @@ Public Class IncassiTest
         Assert.Equal({"350,00", "90,00", "260,00"}, {f.VFattuartoTOTALE.Text, f.VIncassatoTotale.Text, f.VDAFTotale.Text})
         Assert.Equal({150.0, 0, 200}, f.Super2d3dGraph1.Series(0).Cast(Of Double).Take(3))
         Assert.Equal({"2024|5|6"}, Saved("FormVendutoDaIncassare", "FPARAM1, FPARAM4, FPARAM5"))
+        Raise(f.BotCerca, "Click")
+        f.VCodCli1.Text = "9" ' one customer code alone
+        f.VCodCli2.Text = ""
+        Raise(f.Button5, "Click")
+        Assert.Equal({",00|,00|,00", "70,00|,00|70,00"}, {Month(f, 1), Month(f, 3)})
     End Sub
 
     <Fact>
@@ -53,6 +58,10 @@ Public Class IncassiTest
         Assert.Equal({",00|,00|,00", "320,00|130,00|190,00"}, {Month(f, 1), Month(f, 2)})
         Assert.Equal({"320,00", "130,00", "190,00"}, {f.VFattuartoTOTALE.Text, f.VIncassatoTotale.Text, f.VDAFTotale.Text})
         Assert.Equal({"2024"}, Saved("FormAcquistatoDaPagare", "FPARAM1"))
+        Raise(f.BotCerca, "Click")
+        f.VCodCli1.Text = "5" ' one supplier code alone
+        Raise(f.Button5, "Click")
+        Assert.Equal("300,00|100,00|200,00", Month(f, 2))
     End Sub
 
     <Fact>

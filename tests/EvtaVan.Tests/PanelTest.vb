@@ -12,9 +12,10 @@ Public Class PanelTest
                     "('2024-01-10 00:00:00', 1, 'A1', -2, 10, 'R1'), ('2024-03-05 00:00:00', 2, 'A1', -1, 30, 'R2'), " &
                     "('2024-03-06 00:00:00', 4, 'A1', -5, 100, 'R3'), ('2024-02-07 00:00:00', 1, 'A2', -1, 1000, 'R4'), " &
                     "('2023-03-01 00:00:00', 1, 'A1', -1, 7, 'R5'), ('2024-01-04 00:00:00', 3, 'A1', -1, 1, 'C1'), " &
-                    "('2024-01-10 00:00:00', 3, 'A1', -1, 1, 'C2')",
+                    "('2024-01-10 00:00:00', 3, 'A1', -1, 1, 'C2'), ('2024-02-01 00:00:00', 3, 'A1', -1, 1, 'C3'), " &
+                    "('2024-01-20 00:00:00', 3, 'A1', -1, 1, 'C9'), ('2024-04-20 00:00:00', 3, 'A1', -1, 1, 'C9')",
                     "INSERT INTO MARCHE ([cod marca], marca) VALUES ('PR', 'PRADA'), ('GU', 'GUCCI')",
-                    "INSERT INTO TCorrispettivi (RifDoc, Codcli, TotaleCorrispettivo) VALUES ('C1', 1, 100), ('C2', 1, 50)"},
+                    "INSERT INTO TCorrispettivi (RifDoc, Codcli, TotaleCorrispettivo) VALUES ('C1', 1, 100), ('C2', 1, 50), ('C3', 2, 20)"},
                    "INSERT INTO TABELLE0F (Ttipo, Tkey, Tdescrizione, Tcampo1, Tcampo2, Tcampo3, Tcampo4, Tcampo5, Tcampo6, Tcampo7, Tcampo8, Tcampo9, Tcampo10) VALUES " &
                    "('TIPO MOVIMENTO', '1', 'VENDITE C/DDT', 'S', 'S', 'S', 'S', 'S', ' ', ' ', ' ', ' ', ' '), " &
                    "('TIPO MOVIMENTO', '2', 'VENDITE C/FATTURA', 'S', 'S', 'S', 'S', 'S', ' ', ' ', ' ', ' ', ' '), " &
@@ -89,5 +90,21 @@ Public Class PanelTest
         Dim f As Object = Open("FormVenditeSettimana", 6, "LINE", 14, "01/01/2024", 15, "15/01/2024")
         Assert.Equal({"2024", "150,00"}, {f.VANNO.Text, f.VORTOTALE.Text})
         Assert.Equal({100.0, 50.0, 0}, Values(Member(f, "Chart2")))
+    End Sub
+
+    ' A start date alone runs to the last week, and one customer code counts that customer alone. C9 has no receipt.
+    <Fact>
+    Public Sub VendutoSettimanaFromAStartDateAloneForOneCustomer()
+        Dim f As Object = Open("FormVenditeSettimana", 4, "2", 6, "LINE", 14, "08/01/2024")
+        Assert.Equal({"2024", "20,00"}, {f.VANNO.Text, f.VORTOTALE.Text})
+    End Sub
+
+    ' The monthly routine likewise: from a start date alone to December, a month of C9 alone counting zero.
+    <Fact>
+    Public Sub VendutoSettimanaMonthlyFromAStartDateAloneRunsToDecember()
+        Dim f = CType(Open("FormVenditeSettimana"), EvtaVan.FormVenditeSettimana)
+        f.Vdata1.Text = "01/01/2024"
+        f.CaricaIstogramma("BAR3D")
+        Assert.Equal({"150,00", "20,00", ",00", ",00", "170,00"}, {f.VOR1.Text, f.VOR2.Text, f.VOR3.Text, f.VOR4.Text, f.VORTOTALE.Text})
     End Sub
 End Class
