@@ -82,13 +82,16 @@ Public Class FINTScadenze
                 kp = kp + 1
                 ' At most 1000 rows are shown; the rest of the recordset is not read.
                 If kp > 1000 Then Exit Do
+                ' Every row gets its own item: a row flagged both ways shows as corrective, one
+                ' flagged neither way with no type.
                 If T1.Fields("FCORRETTIVA").Value = True Then
                     elenca = .ListView1.Items.Add("Correttiva")
 
-                End If
-                If T1.Fields("FPREVENTIVA").Value = True Then
+                ElseIf T1.Fields("FPREVENTIVA").Value = True Then
                     elenca = .ListView1.Items.Add("Preventiva")
 
+                Else
+                    elenca = .ListView1.Items.Add("")
                 End If
                 ' Subitem order must match the columns set up above: Fields(0..5) follow the
                 ' Select list order.

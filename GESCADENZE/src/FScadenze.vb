@@ -70,7 +70,7 @@ Public Class FScadenze
             Exit Function
         End If
 
-        If VNrScadenza.Text.Trim = "" Then
+        If VdataScadenza.Text.Trim = "" Then
             MsgBox("Attenzione Inserire la Data Scadenza")
             Exit Function
         End If

@@ -25,7 +25,8 @@ Public Class ScadenzeTest
                    "(1, '2024-03-05 00:00:00', 'Correttiva aperta', 'RECLAMO', 11, '2024-03-01 00:00:00', 1, 0, '1899-12-30 00:00:00'), " &
                    "(2, '2024-03-20 00:00:00', 'Preventiva aperta', 'AUDIT', 12, '2024-03-18 00:00:00', 0, 1, '1899-12-30 00:00:00'), " &
                    "(3, '2024-03-10 00:00:00', 'Correttiva chiusa', 'RECLAMO', 13, '2024-03-09 00:00:00', 1, 0, '2024-04-02 00:00:00'), " &
-                   "(4, '2024-02-10 00:00:00', 'Correttiva di febbraio', 'RECLAMO', 14, '2024-02-09 00:00:00', 1, 0, '1899-12-30 00:00:00')")
+                   "(4, '2024-02-10 00:00:00', 'Correttiva di febbraio', 'RECLAMO', 14, '2024-02-09 00:00:00', 1, 0, '1899-12-30 00:00:00'), " &
+                   "(5, '2024-03-12 00:00:00', 'Senza tipo', 'AUDIT', 15, '2024-03-11 00:00:00', 0, 0, '1899-12-30 00:00:00')")
         BehindTheLicence()
     End Sub
 
@@ -214,5 +215,8 @@ Public Class ScadenzeTest
         f.VDATAAZIONE2.Text = "31/03/2024"
         Raise(f.Bcerca, "Click")
         Assert.Equal({New String() {"Correttiva", "1", "05/03/2024", "Correttiva aperta", "RECLAMO", "11", "01/03/2024", "00:00:00"}}, f.ListView1.Items.Cast(Of ListViewItem).Select(AddressOf Cells))
+        f.Vcorrettiva.Checked = False ' every type: action 5 has neither flag
+        Raise(f.Bcerca, "Click")
+        Assert.Equal({"Correttiva 1", "Preventiva 2", " 5"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(1).Text))
     End Sub
 End Class
