@@ -5,10 +5,10 @@ Friend Class FormMail
 	Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds and sends the message from the form fields. Only SmtpException is caught and shown;
-    ''' other errors reach the caller.
+    ''' Builds and sends the message from the form fields and returns True once it is sent. An
+    ''' address or SMTP error is shown and returns False; other errors reach the caller.
     ''' </summary>
-    Public Sub InvioEMail()
+    Public Function InvioEMail() As Boolean
 
         Dim mailObj As New MailMessage
         Dim smtp As SmtpClient
@@ -29,10 +29,11 @@ Friend Class FormMail
             smtp.Credentials = SMTPUserInfo
         End If
         ' Imposta destinatario e mittente
+        Try
         With mailObj
             .To.Clear()
-            ' An empty or malformed address throws here, outside the Try. Several addresses may be
-            ' given separated by commas.
+            ' An empty or malformed address throws here and is shown below. Several addresses may
+            ' be given separated by commas.
             .To.Add(txtToEmail.Text)
             If txtCcEmail.Text.Trim <> "" Then
                 .CC.Add(txtCcEmail.Text)
@@ -54,7 +55,6 @@ Friend Class FormMail
             ' VERIFICA DELL'AVVENUTA CONSEGNA
             .DeliveryNotificationOptions = DeliveryNotificationOptions.OnSuccess
         End With
-        Try
             ' With both values empty, the logged-on Windows account's credentials are passed to
             ' the server.
             If username.Trim = "" And password.Trim = "" Then
@@ -65,13 +65,14 @@ Friend Class FormMail
             System.Windows.Forms.Application.DoEvents()
             Cursor.Current = Cursors.Arrow
             MsgBox("INVIO MAIL TERMINATO REGOLARMENTE")
-        Catch err As SmtpException
+            InvioEMail = True
+        Catch err As Exception When TypeOf err Is SmtpException OrElse TypeOf err Is FormatException OrElse TypeOf err Is ArgumentException
             MsgBox(err.Message)
         Finally
             mailObj.Attachments.Dispose()   ' under Mono, MailMessage.Dispose leaves the attached file open
             mailObj.Dispose()
         End Try
-    End Sub
+    End Function
 
     Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
         Dim VarAttachment As System.Windows.Forms.OpenFileDialog
@@ -89,7 +90,7 @@ Friend Class FormMail
     End Sub
 
     Private Sub BINVIA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BINVIA.Click
-        Call InvioEMail()
+        If Not InvioEMail() Then Exit Sub
         MsgBox("Invio Mail terminato regolarmente")
         Me.Close()
     End Sub

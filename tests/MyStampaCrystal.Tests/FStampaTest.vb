@@ -166,13 +166,34 @@ Public Class FStampaTest
         Next
     End Sub
 
-    <Fact>
-    Public Sub AnEmptyRecipientFailsBeforeSending()
+    ' No recipient, or no SMTP server listening: the one message is the error, and the mail stays open.
+    <Theory>
+    <InlineData("")>
+    <InlineData("cliente@esempio.it")>
+    Public Sub AFailedSendIsShownAndTheMailStaysOpen(Destinatario As String)
         Using Mail As New FormMail
             Mail.txtFromEmail.Text = "ufficio@esempio.it"
-            Mail.txtToEmail.Text = ""
-            Assert.Throws(Of ArgumentException)(Sub() Mail.InvioEMail())
+            Mail.txtToEmail.Text = Destinatario
+            Mail.Show()
+            Dim Messaggi = Modal(AddressOf Mail.BINVIA.PerformClick)
+            Assert.Single(Messaggi)
+            Assert.DoesNotContain("REGOLARMENTE", Messaggi(0).ToUpper)
+            Assert.True(Mail.Visible)
         End Using
+    End Sub
+
+    ' A page whose content stream can't be decoded is skipped; the text of the pages around it stays.
+    <Fact>
+    Public Sub ConvertToTextKeepsThePagesAroundOneItCannotRead()
+        Dim Pagina = Function(n As Integer, Filtro As String, Contenuto As String) $"{n} 0 obj<</Type/Page/Parent 2 0 R/MediaBox[0 0 200 200]/Contents {n + 3} 0 R>>endobj" & vbLf &
+            $"{n + 3} 0 obj<</Length {Contenuto.Length}{Filtro}>>stream" & vbLf & Contenuto & vbLf & "endstream endobj" & vbLf
+        File.WriteAllText(Dir & "Tre.pdf", "%PDF-1.4" & vbLf & "1 0 obj<</Type/Catalog/Pages 2 0 R>>endobj" & vbLf &
+            "2 0 obj<</Type/Pages/Kids[3 0 R 4 0 R 5 0 R]/Count 3>>endobj" & vbLf &
+            Pagina(3, "", "BT (Prima) Tj ET") & Pagina(4, "/Filter/Ignoto", "BT (Seconda) Tj ET") & Pagina(5, "", "BT (Terza) Tj ET") &
+            "trailer<</Root 1 0 R>>" & vbLf & "%%EOF")
+        Dim Testo = New ExtractPDF().ConvertToText(Dir & "Tre.pdf", Nothing)
+        Assert.Contains("Prima", Testo)
+        Assert.Contains("Terza", Testo)
     End Sub
 
     ' A minimal SMTP server for one client: answers every command and returns what it received.

@@ -82,9 +82,8 @@ Public Class ExtractPDF
                 contentList = Nothing
 
             Catch ex As Exception
-                ' A failure in any stream returns a single space and drops the text already
-                ' gathered from earlier pages.
-                Return " "
+                ' A page whose stream cannot be read is skipped; the text of the other pages stays.
+                Continue For
             End Try
 
         Next
